@@ -1,0 +1,69 @@
+Partial Class frmRemote
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripLabel3 As ToolStripLabel
+    Friend WithEvents ToolStripSeparator7 As ToolStripSeparator
+    Friend WithEvents cmdContact_Filter As ToolStripButton
+    Friend WithEvents txtContactFilter As ToolStripTextBox
+    Friend WithEvents ToolStripLabel4 As ToolStripLabel
+    Friend WithEvents ToolStripLabel7 As ToolStripLabel
+    Friend WithEvents lblListCount_Contacts As ToolStripLabel
+    Friend WithEvents lstAccounts As ListView
+    Friend WithEvents ToolStrip3 As ToolStrip
+    Friend WithEvents ToolStripLabel5 As ToolStripLabel
+    Friend WithEvents ToolStripSeparator8 As ToolStripSeparator
+    Friend WithEvents cmdAccount_Filter As ToolStripButton
+    Friend WithEvents txtAccountFilter As ToolStripTextBox
+    Friend WithEvents ToolStripLabel6 As ToolStripLabel
+    Friend WithEvents ToolStripLabel9 As ToolStripLabel
+    Friend WithEvents lblListCount_Account As ToolStripLabel
+    Friend WithEvents lstHistory As ListView
+    Friend WithEvents ToolStrip1 As ToolStrip
+    Friend WithEvents lblListCount_History As ToolStripLabel
+    Friend WithEvents TasksToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents OpenToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents MikrotikToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MyTasksToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CallTeckToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents OPtionsToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents SettingsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Contact_ID As ColumnHeader
+    Friend WithEvents Contact_Title As ColumnHeader
+    Friend WithEvents Contact_FirstName As ColumnHeader
+    Friend WithEvents Contact_LastName As ColumnHeader
+    Friend WithEvents Contact_User As ColumnHeader
+    Friend WithEvents Account_ID As ColumnHeader
+    Friend WithEvents Account_Reference As ColumnHeader
+    Friend WithEvents Account_Name As ColumnHeader
+    Friend WithEvents Account_IP As ColumnHeader
+    Friend WithEvents Account_Phone As ColumnHeader
+    Friend WithEvents Account_Anydesk As ColumnHeader
+    Friend WithEvents Account_RustDesk As ColumnHeader
+    Friend WithEvents History_ID As ColumnHeader
+    Friend WithEvents History_Acc_Cont As ColumnHeader
+    Friend WithEvents History_Acc_Name As ColumnHeader
+    Friend WithEvents History_Using As ColumnHeader
+    Friend WithEvents History_LastConnect As ColumnHeader
+    Friend WithEvents lblUsing As Label
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents ImageList1 As ImageList
+    Friend WithEvents Contact_Phone As ColumnHeader
+    Friend WithEvents Contact_IP As ColumnHeader
+    Friend WithEvents Contact_Anydesk As ColumnHeader
+    Friend WithEvents Contact_RustDesk As ColumnHeader
+    Friend WithEvents SplitContainerMain As SplitContainer
+    Friend WithEvents SplitContainerSearchAndFound As SplitContainer
+    Friend WithEvents SplitContainerAccountContact As SplitContainer
+    Friend WithEvents SplitContainerHistoryConnection As SplitContainer
+    Friend WithEvents ToolStripStatusLabel1 As ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel3 As ToolStripStatusLabel
+    Friend WithEvents lblRemoteType As ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel5 As ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel6 As ToolStripStatusLabel
+    Friend WithEvents lblRemoteName As ToolStripStatusLabel
+    Friend WithEvents SaveLayoutToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents chkFreeze As CheckBox
+    Friend WithEvents ToolStripMenuItem1 As ToolStripSeparator
+
+
+End Class

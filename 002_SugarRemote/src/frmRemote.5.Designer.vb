@@ -1,0 +1,53 @@
+Partial Class frmRemote
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents AskAgainToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DialUsingCell As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AskAgainToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DeleteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CancelToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RcAccountList As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents EditToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FullEditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ShowMiscellaneousToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RcCallAccount As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AskAgainToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectPhoneToDialToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CancelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents phone_extention_c As System.Windows.Forms.ColumnHeader
+    Friend WithEvents windows_logon_password_c As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCallLog As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnyDeskToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KnowledgeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PictureBoxHourGlass As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CreateDesktopToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PictureBoxWait As PictureBox
+    Friend WithEvents ExternalAppsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AnyDeskToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents FileZillaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents GREsxiToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents GRMikroToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PuttyToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RemoteDesktopToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RustDeskToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TeamViewerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents UVNCToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents VSphereToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents WebBrowserToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents WinboxToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As ToolStripMenuItem
+    Friend WithEvents lblUserName As ToolStripMenuItem
+    Friend WithEvents cmdHistoryRefresh As System.Windows.Forms.ToolStripButton
+End Class
