@@ -366,13 +366,13 @@ Partial Class frmRDP
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(169, 5)
+        Me.Button1.Location = New System.Drawing.Point(354, 40)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 23)
+        Me.Button1.Size = New System.Drawing.Size(86, 24)
         Me.Button1.TabIndex = 5
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "Save Shortcut"
+        Me.ToolTipCopy.SetToolTip(Me.Button1, "Save a shortcut that opens this connection")
         Me.Button1.UseVisualStyleBackColor = True
-        Me.Button1.Visible = False
         '
         'rdp
         '

@@ -31,7 +31,7 @@ Public Class frmRDP
                 sAddress = My.Application.CommandLineArgs(1).Replace("♥", " ")
                 sUser = My.Application.CommandLineArgs(2).Replace("♥", " ")
                 ' Only the fourth argument is decrypted; the other three are used as given.
-                sPassword = DecryptString(My.Application.CommandLineArgs(3).Replace("♥", " "))
+                sPassword = DecryptString(My.Application.CommandLineArgs(3)).Replace("♥", " ")
                 LoadTheForm()
 
             Else
@@ -166,7 +166,8 @@ L0:
         Timer1.Enabled = False
         Me.ProgressBarLoading.Visible = False
         Me.GroupBox1.Visible = False
-        Me.txtAddress.Text = Me.rdp.Server.ToString
+        ' Server holds the host only; the port is kept so that Re-Connect reaches the same port.
+        Me.txtAddress.Text = Me.rdp.Server.ToString & If(Me.rdp.AdvancedSettings7.RDPPort = 3389, "", ":" & Me.rdp.AdvancedSettings7.RDPPort)
         Me.txtDomain.Text = Me.rdp.Domain.ToString
         Me.txtUser.Text = Me.rdp.UserName.ToString
     End Sub
@@ -353,6 +354,15 @@ L0:
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         Me.Timer2.Enabled = False
         Me.GroupBox1.Visible = True
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Try
+            Dim MyForm As New frmSaveShortcut
+            MyForm.LoadTheForm(Me)
+        Catch ex As Exception
+            WriteToLog(Me.Name, NameOf(Button1_Click), ex.Message, Erl())
+        End Try
     End Sub
 
     Private Sub frmRDP_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing

@@ -63,14 +63,15 @@ Public Class frmSaveShortcut
             mbOK = False
             ' Returns "" when no folder was saved yet, which fails validation until one is chosen.
             txtFolderToSaveShortcut.Text = GetSetting(My.Application.Info.AssemblyName, "Settings", "LastFolder", "")
-            Dim sCleanHostName As String = frmMain.txtName.Text.Replace(" ", "_")
-            ' Host, user and encrypted password are separated by single spaces, so each must be
-            ' one space-free token; for example "My Server" becomes "My_Server".
-            txtArguments.Text = sCleanHostName & " " & frmMain.txtUser.Text & " " & EncryptString(frmMain.txtPassword.Text)
+            Dim MyRDP As frmRDP = CallingForm
+            Dim sCleanHostName As String = MyRDP.txtConnectedTo.Text.Replace(" ", "_")
+            ' The four arguments frmRDP reads: site, address, user and encrypted password, separated
+            ' by single spaces, with "♥" for the spaces inside each; for example "My Server" becomes "My♥Server".
+            txtArguments.Text = MyRDP.txtConnectedTo.Text.Replace(" ", "♥") & " " & MyRDP.txtAddress.Text.Replace(" ", "♥") & " " & MyRDP.txtUser.Text.Replace(" ", "♥") & " " & EncryptString(MyRDP.txtPassword.Text.Replace(" ", "♥"))
             txtDescription.Text = "Use RDP to connect to " & sCleanHostName
             txtHotKey.Text = ""
             txtIconLocation.Text = gsPathOfRdp_exe
-            txtNameOfShortcut.Text = frmMain.txtName.Text
+            txtNameOfShortcut.Text = MyRDP.txtConnectedTo.Text
 
             txtPathOfExe.Text = gsPathOfRdp_exe
 

@@ -59,7 +59,8 @@ Public Class TransparentMoveResize_class
     End Sub
 
     Private Sub moMyForm_StyleChanged(sender As Object, e As EventArgs) Handles moMyForm.StyleChanged
-        moMyForm.Opacity = 100
+        ' Setting Opacity raises StyleChanged again under Mono, so it is set only when not yet opaque.
+        If moMyForm.Opacity < 1 Then moMyForm.Opacity = 100
     End Sub
 
     Private Sub moMyForm_SystemColorsChanged(sender As Object, e As EventArgs) Handles moMyForm.SystemColorsChanged

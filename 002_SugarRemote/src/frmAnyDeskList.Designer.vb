@@ -76,6 +76,7 @@ Partial Class frmAnyDeskList
         '
         Me.txtSearch.Name = "txtSearch"
         Me.txtSearch.Size = New System.Drawing.Size(100, 25)
+        Me.txtSearch.TextBox.MinimumSize = New System.Drawing.Size(100, 0) 'Mono sizes a ToolStripTextBox by its text; this keeps its width
         '
         'cmd
         '

@@ -106,6 +106,10 @@ Public Class frmAnyDeskList
         LoadTheList()
     End Sub
 
+    Private Sub cmd_Click(sender As Object, e As EventArgs) Handles cmd.Click
+        LoadTheList()
+    End Sub
+
     Private Sub ListView1_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles ListView1.ColumnClick
         modControls.SortMyListViewByColumn(ListView1, e.Column, False)
     End Sub

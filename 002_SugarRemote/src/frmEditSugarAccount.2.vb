@@ -87,7 +87,7 @@ Partial Public Class frmEditSugarAccount
 
             ' The company list is filled before the record loads, and the record then sets
             ' cboCompany.Text to the account's corporation name.
-            modMySQL.PopulateComboBoxFromMySQL(cboCompany, Nothing, "gr_corporations", "id", "name")
+            modMySQL.PopulateComboBoxFromMySQL(cboCompany, "gr_corporations", "id", "name")
 
             ' LoadTheRecord returns False only when it throws, so an id with no matching account
             ' still opens the form with no record loaded.
@@ -542,5 +542,107 @@ Partial Public Class frmEditSugarAccount
 
         Return LoadContactList_Error
     End Function
+
+    ''' <summary>
+    ''' Rebuilds lstMisc from the account's non-deleted miscellaneous entries, narrowed to those whose
+    ''' descriptor or values hold the text of txtMiscSearch when it has any.
+    ''' </summary>
+    Private Function LoadMiscList() As Boolean
+        Dim LoadMiscList_Error As Boolean = False
+
+        Dim sugarData As DataTable = New DataTable
+
+        Try
+            lstMisc.Items.Clear()
+
+            Dim sqlSELECT As String = ""
+
+            sqlSELECT += " SELECT `gr_miscellaneous`.`id`, `gr_miscellaneous`.`name`, `gr_miscellaneous`.`value_1`, `gr_miscellaneous`.`value_2` "
+            sqlSELECT += " FROM `sugarcrm`.`gr_miscellaneous_accounts_c` "
+            sqlSELECT += " INNER JOIN `sugarcrm`.`gr_miscellaneous` ON (`gr_miscellaneous_accounts_c`.`gr_miscellaneous_accountsgr_miscellaneous_idb` = `gr_miscellaneous`.`id`) "
+            sqlSELECT += " WHERE (`gr_miscellaneous_accounts_c`.`gr_miscellaneous_accountsaccounts_ida` = '" & lblID.Text.Replace("\", "\\").Replace("'", "''") & "' "
+            sqlSELECT += "     AND `gr_miscellaneous_accounts_c`.`deleted` = 0 AND `gr_miscellaneous`.`deleted` = 0) "
+            If txtMiscSearch.Text.Trim <> "" Then
+                sqlSELECT += " AND (CONCAT_WS(' ', `gr_miscellaneous`.`name`, `gr_miscellaneous`.`value_1`, `gr_miscellaneous`.`value_2`) LIKE '%" & txtMiscSearch.Text.Trim.Replace("\", "\\").Replace("'", "''") & "%') "
+            End If
+            sqlSELECT += " ORDER BY `gr_miscellaneous`.`name` ASC; "
+
+            sugarData = RESTBigGet(sqlSELECT)
+
+            For ctr As Int32 = 0 To sugarData.Rows.Count - 1
+                Dim newItem As New ListViewItem(sugarData.Rows(ctr).Item("id").ToString)
+                newItem.SubItems.Add(sugarData.Rows(ctr).Item("name").ToString)
+                newItem.SubItems.Add(sugarData.Rows(ctr).Item("value_1").ToString)
+                newItem.SubItems.Add(sugarData.Rows(ctr).Item("value_2").ToString)
+                lstMisc.Items.Add(newItem)
+            Next
+
+            LoadMiscList_Error = True
+        Catch ex As Exception
+            modErrorHandling.WriteToErrorLog(msModuleName, "LoadMiscList", ex.Message, Erl())
+        Finally
+            sugarData.Dispose()
+            sugarData = Nothing
+            lblMiscListCount.Text = "List Count: " & lstMisc.Items.Count
+        End Try
+
+        Return LoadMiscList_Error
+    End Function
+
+    Private Sub cmdMiscListSearch_Click(sender As Object, e As EventArgs) Handles cmdMiscListSearch.Click
+        LoadMiscList()
+    End Sub
+
+    Private Sub txtMiscSearch_KeyDown(sender As Object, e As KeyEventArgs) Handles txtMiscSearch.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            e.SuppressKeyPress = True
+            LoadMiscList()
+        End If
+    End Sub
+
+    Private Sub txtMiscSearch_TextChanged(sender As Object, e As EventArgs) Handles txtMiscSearch.TextChanged
+        LoadMiscList()
+    End Sub
+
+    Private Sub cmdNewContact_Click(sender As Object, e As EventArgs) Handles cmdNewContact.Click
+        Try
+            If frmEditContact.LoadTheForm("", lblID.Text, txtName.Text) Then
+                LoadContactList()
+            End If
+        Catch ex As Exception
+            modErrorHandling.WriteToErrorLog(msModuleName, "cmdNewContact_Click", ex.Message, Erl())
+        End Try
+    End Sub
+
+    Private Sub cmdShowPassword_Click(sender As Object, e As EventArgs) Handles cmdShowPassword.Click
+        ShowPasswords(True)
+    End Sub
+
+    Private Sub cmdHidePassword_Click(sender As Object, e As EventArgs) Handles cmdHidePassword.Click
+        ShowPasswords(False)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the masked passwords in plain text (True) or masks them again (False); only the button
+    ''' that does the opposite stays visible.
+    ''' </summary>
+    Private Sub ShowPasswords(ByVal bShow As Boolean)
+        Try
+            Dim cPasswordChar As Char = If(bShow, Nothing, "*"c)
+            For Each MyTextBox As TextBox In New TextBox() {txtServerPass, txtAnyDeskPass, txtVncPassword, txtTvPass, txtRustDeskPassword, txtLmiPass, txtInternetLogonPass_P, txtInternetLogonPass_S, txtInternetLogonPass_W}
+                MyTextBox.PasswordChar = cPasswordChar
+            Next
+            cmdShowPassword.Visible = Not bShow
+            cmdHidePassword.Visible = bShow
+        Catch ex As Exception
+            modErrorHandling.WriteToErrorLog(msModuleName, "ShowPasswords", ex.Message, Erl())
+        End Try
+    End Sub
+
+    Private Sub rbIsCustomerYes_CheckedChanged(sender As Object, e As EventArgs) Handles rbIsCustomerYes.CheckedChanged
+        ' The pair changes together, so both are marked: the chosen one green, the other plain.
+        CheckBoxToGreen(rbIsCustomerYes)
+        CheckBoxToGreen(rbIsCustomerNo)
+    End Sub
 
 End Class

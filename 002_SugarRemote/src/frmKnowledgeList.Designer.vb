@@ -87,6 +87,7 @@ Partial Class frmKnowledgeList
         Me.txtSearch.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtSearch.Name = "txtSearch"
         Me.txtSearch.Size = New System.Drawing.Size(200, 25)
+        Me.txtSearch.TextBox.MinimumSize = New System.Drawing.Size(200, 0) 'Mono sizes a ToolStripTextBox by its text; this keeps its width
         '
         'cmdSearch
         '

@@ -73,13 +73,13 @@ Public Class frmLogMeIn
             WebBrowser1.Navigate("https://accounts.logme.in/login.aspx?clusterid=04&returnurl=https%3A%2F%2Fsecure.logmein.com%2Ffederated%2Floginsso.aspx&headerframe=https%3A%2F%2Fsecure.logmein.com%2Ffederated%2Fresources%2Fheaderframe.aspx&productframe=https%3A%2F%2Fsecure.logmein.com%2Fcommon%2Fpages%2Fcls%2Flogin.aspx&lang=en-CA&skin=logmein&regtype=R&trackingproducttype=2&trackinguniqueid=8e43f79b-7961-4862-bc6b-9d7bca8afa83")
             ' The fields are filled only after the login page has loaded, because before that the
             ' elements do not exist yet.
-            Call WaitForPageToComplete(WebBrowser1, "login.aspx?")
+            Call WaitForPageToComplete(WebBrowser1, "login.aspx?", False)
             WebBrowser1.Document.GetElementById("email").SetAttribute("Value", txtAcountName.Text)
             WebBrowser1.Document.GetElementById("password").SetAttribute("Value", txtAcountPassword.Text)
             WebBrowser1.Document.All.Item("btnSubmit").InvokeMember("click")
             ' LoadMyCombo reads the computer list from a frame on this page, so it must wait until
             ' the page has loaded.
-            Call WaitForPageToComplete(WebBrowser1, "Central.aspx")
+            Call WaitForPageToComplete(WebBrowser1, "Central.aspx", False)
             LoadMyCombo()
             bResult = True
         Catch ex As Exception
@@ -137,7 +137,7 @@ Public Class frmLogMeIn
                     Call WaitForPageToComplete(WebBrowser1, "https://secure.logmein.com/central/Central.aspx", True)
                 End If
                 WebBrowser1.Navigate("https://accounts.logme.in/logout.aspx?clusterid=03&returnurl=https%3a%2f%2fsecure.logmein.com%2ffederated%2floginsso.aspx&headerframe=https%3a%2f%2fsecure.logmein.com%2ffederated%2fresources%2fheaderframe.aspx&productframe=https%3a%2f%2fsecure.logmein.com%2fcommon%2fpages%2fcls%2flogin.aspx&lang=en-US&skin=logmein&regtype=R&trackingproducttype=2&trackinguniqueid=7e76d1f6-54ed-449a-b1c0-c211ee172595&socialloginenabled=0")
-                Call WaitForPageToComplete(WebBrowser1, "loggedout")
+                Call WaitForPageToComplete(WebBrowser1, "loggedout", False)
                 mbOkToClose = True
                 Me.Close()
                 If WebBrowser1.Url.ToString = "https://secure.logmein.com/central/Central.aspx" Then

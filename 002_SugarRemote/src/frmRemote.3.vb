@@ -207,7 +207,7 @@ Partial Public Class frmRemote
     ''' Fills lstAccounts with the given account, or with every account of its corporation, then
     ''' selects and bolds the given one.
     ''' </summary>
-    Private Function LoadList_Accounts(ByRef AccountID As String, Optional ByVal LoadListContactsAfter As Boolean = True) As Boolean
+    Friend Function LoadList_Accounts(ByRef AccountID As String, Optional ByVal LoadListContactsAfter As Boolean = True) As Boolean
         Dim bReturn As Boolean = False
         Dim MysqlTable As New DataTable
         ' Set before Try so Finally always restores the cursor, including on the Return False

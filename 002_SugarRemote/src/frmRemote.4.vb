@@ -1,7 +1,7 @@
 Partial Public Class frmRemote
     Inherits Form
 
-    Private Function LoadList_Contacts(ByVal AccountID As String, ByVal sContactID As String, ByVal LoadAccountListAfter As Boolean) As Boolean
+    Friend Function LoadList_Contacts(ByVal AccountID As String, ByVal sContactID As String, ByVal LoadAccountListAfter As Boolean) As Boolean
         Dim bResult As Boolean = False
         Dim MyTempTable As New DataTable
         Dim sAccountName As String = ""
@@ -99,6 +99,9 @@ Partial Public Class frmRemote
 
         Try
             Me.Show()
+            ' Fixed only once shown: Mono takes a hidden Panel2 as 0 wide and would keep it so.
+            SplitContainerMain.FixedPanel = FixedPanel.Panel2
+            SplitContainerHistoryConnection.FixedPanel = FixedPanel.Panel2
 
             Call LoadProgramSettings()
             Call ShowHourGlass(True)

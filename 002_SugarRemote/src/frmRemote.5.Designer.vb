@@ -27,6 +27,7 @@ Partial Class frmRemote
     Friend WithEvents AnyDeskToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents KnowledgeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QuaraVoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PictureBoxHourGlass As System.Windows.Forms.PictureBox
     Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripSeparator

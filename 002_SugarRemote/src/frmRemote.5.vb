@@ -200,7 +200,7 @@ Partial Public Class frmRemote
     ''' Builds a fresh record from the selected row, replacing the previous one. Only lstAccounts is
     ''' treated as an account; any other list is treated as a contact.
     ''' </summary>
-    Private Function LoadSelectedRecord(ByRef MyList As ListView) As Boolean
+    Friend Function LoadSelectedRecord(ByRef MyList As ListView) As Boolean
         LoadSelectedRecord = False
         Try
             If MyList.SelectedItems.Count > 0 Then
@@ -381,7 +381,7 @@ Partial Public Class frmRemote
                     Dim oListItem As ListViewItem = lstLastConnected.Items.Add(oDataTable.Rows(iRow).Item("id").ToString)
                     oListItem.SubItems.Add(DateTimeFromAnything(oDataTable.Rows(iRow).Item("DateAndTime"), True, False, True, False, ""))
                     oListItem.SubItems.Add(oDataTable.Rows(iRow).Item("UserName").ToString)
-                    oListItem.SubItems.Add(NameOfProtocol(SelectedProtocolFromSugar(oDataTable.Rows(iRow).Item("ConnectingWith").ToString)))
+                    oListItem.SubItems.Add(NameOfProtocol(modProgram.ProtocolNumberFromSugar(oDataTable.Rows(iRow).Item("ConnectingWith").ToString)))
                     MakeRowRedIfLessThan30Minutes(oListItem)
                 Next
             End If

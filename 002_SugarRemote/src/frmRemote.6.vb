@@ -36,7 +36,7 @@ Partial Public Class frmRemote
                         MyIDKey &= " " & txtAddress.Text.Replace(" ", "♥")
                         MyIDKey &= " " & txtUserName.Text.Replace(" ", "♥")
                         MyIDKey &= " " & EncryptString(txtUserPassword.Text.Replace(" ", "♥"))
-                        RunMyProccess(My.Application.Info.DirectoryPath & "\rdp.exe", MyIDKey, True, False, "", False, 0)
+                        RunMyProccess(IO.Path.Combine(My.Application.Info.DirectoryPath, "rdp.exe"), MyIDKey, True, False, "", False, 0)
 
                     End If
                 End If
@@ -49,7 +49,7 @@ Partial Public Class frmRemote
                         If MsgBox("Cannot find GR-ESXi, do you want to download it?", vbYesNo) = vbYes Then
                             Dim MyPath As String
                             MyPath = GetDownloadsFolder()
-                            modProgram.DownloadMyFile("https://sugarcrm.zaldatia.example/zips/Tools/GR-ESXi/GR-ESXi-Install.exe", MyPath & "\GR-ESXi-Install.exe", True, False)
+                            modProgram.DownloadMyFile("http" & IIf(gbWebServiceSecure, "s", "") & "://" & gsWebService & "/zips/Tools/GR-ESXi/GR-ESXi-Install.exe", MyPath & "\GR-ESXi-Install.exe", True, False)
                         End If
 
                     End If
@@ -296,13 +296,13 @@ Partial Public Class frmRemote
                 Case "AnyDesk"
                     SelectItemInComboBoxByValue(cboUsing, 8)
                 Case "FileZilla"
-                    SelectItemInComboBoxByValue(cboUsing, 13)
+                    SelectItemInComboBoxByValue(cboUsing, SelectedProtocol.FileZilla)
                 Case "GrEsxi"
                     SelectItemInComboBoxByValue(cboUsing, 12)
                 Case "GrMikro"
                     SelectItemInComboBoxByValue(cboUsing, 9)
                 Case "None"
-                    SelectItemInComboBoxByValue(cboUsing, 14)
+                    SelectItemInComboBoxByValue(cboUsing, SelectedProtocol.None)
                 Case "Putty"
                     SelectItemInComboBoxByValue(cboUsing, 10)
                 Case "RDP"
@@ -317,7 +317,7 @@ Partial Public Class frmRemote
                     SelectItemInComboBoxByValue(cboUsing, 7)
                 Case "Web"
                     SelectItemInComboBoxByValue(cboUsing, 6)
-                Case "Winbox"
+                Case "WinBox"
                     SelectItemInComboBoxByValue(cboUsing, 1)
             End Select
         Catch ex As Exception
@@ -381,7 +381,7 @@ Partial Public Class frmRemote
             Me.Cursor = Cursors.WaitCursor
             Dim vCurrentKey As Object
             vCurrentKey = lstAccounts.SelectedItems(0).Text
-            If frmEditAccount.LoadTheForm(vCurrentKey) Then
+            If frmEditSugarAccount.LoadTheForm(vCurrentKey, Me) Then
                 Call Wait(1)
                 LoadList_Accounts(vCurrentKey, False)
             End If

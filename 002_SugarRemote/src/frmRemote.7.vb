@@ -5,7 +5,7 @@ Partial Public Class frmRemote
 
 #Region "ContextMenuItems_Accounts"
 
-    Private Sub RcCallAccount_Click(sender As Object, e As EventArgs) Handles RcCallAccount.Click
+    Private Sub RcCallAccount_Click(sender As Object, e As EventArgs) Handles RcCallAccount.Click, AskAgainToolStripMenuItem2.Click
         ' get details
         ' send to modPhone
         Try
@@ -150,7 +150,7 @@ Partial Public Class frmRemote
         End Try
     End Sub
 
-    Private Sub DialUsingCell_Click(sender As Object, e As EventArgs) Handles DialUsingCell.Click
+    Private Sub DialUsingCell_Click(sender As Object, e As EventArgs) Handles DialUsingCell.Click, AskAgainToolStripMenuItem.Click
         Try
             Dim sLoadName As String
             Dim sPhoneNumber As String
@@ -579,7 +579,7 @@ Partial Public Class frmRemote
 
     Private Sub RemoteDesktopToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RemoteDesktopToolStripMenuItem.Click
         Try
-            System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\rdp.exe")
+            System.Diagnostics.Process.Start(IO.Path.Combine(My.Application.Info.DirectoryPath, "rdp.exe"))
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "RemoteDesktopToolStripMenuItem_Click", ex.Message, Erl)
         Finally

@@ -73,19 +73,6 @@ Partial Public Class frmRemote
         None
     End Enum
 
-    Private Enum CopyToClipboard_e
-        Name_
-        Phone_
-        AnyDesk_
-        IP_
-        Email_Address
-        Email_User
-        Email_Password
-        Notes_
-        Tab_Delimited
-        Extension_
-    End Enum
-
     Private Enum SearchEnum
         Account
         Contact
@@ -188,7 +175,7 @@ Partial Public Class frmRemote
             Dim lsURL As String
             Dim lsSaveTo As String
 
-            lsURL = "https://" & gsWebService & "/zips/SugarRemote/SugarRemote_Install.exe"
+            lsURL = "http" & IIf(gbWebServiceSecure, "s", "") & "://" & gsWebService & "/zips/SugarRemote/SugarRemote_Install.exe"
             lsSaveTo = My.Computer.FileSystem.SpecialDirectories.Temp & "\SugarRemote_Install.exe"
 
             Dim loDownloader As Downloader_class

@@ -1765,7 +1765,6 @@ Partial Class frmRemote
         'SplitContainerMain
         '
         Me.SplitContainerMain.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SplitContainerMain.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
         Me.SplitContainerMain.Location = New System.Drawing.Point(0, 24)
         Me.SplitContainerMain.Name = "SplitContainerMain"
         '
@@ -1824,7 +1823,6 @@ Partial Class frmRemote
         'SplitContainerHistoryConnection
         '
         Me.SplitContainerHistoryConnection.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SplitContainerHistoryConnection.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
         Me.SplitContainerHistoryConnection.Location = New System.Drawing.Point(5, 5)
         Me.SplitContainerHistoryConnection.Name = "SplitContainerHistoryConnection"
         Me.SplitContainerHistoryConnection.Orientation = System.Windows.Forms.Orientation.Horizontal

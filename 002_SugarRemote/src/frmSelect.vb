@@ -191,7 +191,7 @@ Public Class frmSelect
     End Sub
 
     Private Sub ListView1_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles ListView1.ColumnClick
-        Call SortMyListViewByColumn(ListView1, e.Column, ReverseSort:=False)
+        Call SortMyListViewByColumn(ListView1, e.Column, ForceAscending:=False)
     End Sub
 
     Private Sub ListView1_DoubleClick(sender As Object, e As EventArgs) Handles ListView1.DoubleClick

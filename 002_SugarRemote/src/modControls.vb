@@ -569,6 +569,7 @@ L0:
             If TargetListView Is Nothing Then TargetListView = New Windows.Forms.ListView
 
             If ClearColumnsBefore = True Then
+                TargetListView.Items.Clear()
                 TargetListView.Columns.Clear()
                 For iCol As Integer = 0 To SourceListView.Columns.Count - 1
                     Dim ch As New ColumnHeader
@@ -614,7 +615,7 @@ L0:
         MyCombo.Items.Add(New ComboBoxItem(modProgram.SelectedProtocol.WebBrowser, "WebBrowser"))
         MyCombo.Items.Add(New ComboBoxItem(modProgram.SelectedProtocol.vSphere, "vSphere"))
         MyCombo.Items.Add(New ComboBoxItem(modProgram.SelectedProtocol.AnyDesk, "AnyDesk"))
-        MyCombo.Items.Add(New ComboBoxItem(modProgram.SelectedProtocol.GR_Mikro, "GR_Mikro"))
+        MyCombo.Items.Add(New ComboBoxItem(modProgram.SelectedProtocol.GrMikro, "GR_Mikro"))
         MyCombo.Items.Add(New ComboBoxItem(modProgram.SelectedProtocol.Putty, "Putty"))
         MyCombo.Items.Add(New ComboBoxItem(modProgram.SelectedProtocol.RustDesk, "RustDesk"))
         MyCombo.Items.Add(New ComboBoxItem(modProgram.SelectedProtocol.GrEsxi, "GrEsxi"))

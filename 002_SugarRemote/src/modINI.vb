@@ -10,28 +10,6 @@ Module modINI
     Public gbIniFileInExeFolder As Boolean = False
 
 
-    ' Declares that allow us to interface with Windows API
-    ' and write/read from the INI file.
-    Private Declare Unicode Function WritePrivateProfileString Lib "kernel32" _
-                            Alias "WritePrivateProfileStringW" _
-                            (<MarshalAs(UnmanagedType.VBByRefStr)> ByVal lpApplicationName As String, _
-                             <MarshalAs(UnmanagedType.VBByRefStr)> ByVal lpKeyName As String, _
-                             <MarshalAs(UnmanagedType.VBByRefStr)> ByVal lpString As String, _
-                             <MarshalAs(UnmanagedType.VBByRefStr)> ByVal lpFileName As String) As Integer
-
-    ''' <summary>
-    ''' VBByRefStr lets the API write into the preallocated lpReturnedString buffer that ReadIni
-    ''' passes in.
-    ''' </summary>
-    Private Declare Unicode Function GetPrivateProfileString Lib "kernel32" _
-                            Alias "GetPrivateProfileStringW" _
-                             (<MarshalAs(UnmanagedType.VBByRefStr)> ByVal lpApplicationName As String, _
-                              <MarshalAs(UnmanagedType.VBByRefStr)> ByVal lpKeyName As String, _
-                              <MarshalAs(UnmanagedType.VBByRefStr)> ByVal lpDefault As String, _
-                              <MarshalAs(UnmanagedType.VBByRefStr)> ByVal lpReturnedString As String, _
-                              ByVal nSize As Integer, _
-                              <MarshalAs(UnmanagedType.VBByRefStr)> ByVal lpFileName As String) As Integer
-
     ''-------------------------------------------------------------------------------
     ''                  Write a String To The INI File.
     ''-------------------------------------------------------------------------------

@@ -38,6 +38,7 @@ Module modProgram
         Putty = 10
         RustDesk = 11
         GrEsxi = 12
+        LogMeIn = 13
     End Enum
 
 
@@ -85,6 +86,7 @@ Module modProgram
     Public gsPathOfOtherBrowser As String = ""
     Public gsSelectedBrowser As String = ""
     Public gsPathOfSelectedBrowser As String = ""
+    Public gsPathOfRdp_exe As String = My.Application.Info.DirectoryPath & "\rdp.exe"
     Public gbGoogleChrome As Boolean = False
     Public gbInternetExplorer As Boolean = False
     Public gbMozillaFirefox As Boolean = False
@@ -326,7 +328,8 @@ Module modProgram
                 If frmMain.rdAnyDesk.Checked Then mSelectedProtocol = SelectedProtocol.AnyDesk
                 If frmMain.rdRemoteDesktop.Checked Then mSelectedProtocol = SelectedProtocol.RemoteDesktop
                 If frmMain.rdTeamViewer.Checked Then mSelectedProtocol = SelectedProtocol.TeamViewer
-                If frmMain.rdPutty.Checked Then mSelectedProtocol = SelectedProtocol.UltraVNC
+                If frmMain.rdPutty.Checked Then mSelectedProtocol = SelectedProtocol.Putty
+                If frmMain.rbRustDesk.Checked Then mSelectedProtocol = SelectedProtocol.RustDesk
                 If frmMain.rdvSphere.Checked Then mSelectedProtocol = SelectedProtocol.vSphere
                 If frmMain.rdWebBrowser.Checked Then mSelectedProtocol = SelectedProtocol.WebBrowser
 
@@ -1283,7 +1286,7 @@ Module modProgram
                     bIsInstalled = True
                 Else
                     If MsgBox("Could not find MikrotikMe." & vbCrLf & "Would you like to download and install it?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                        modProgram.DownloadMyFile("http://sugarcrm.zaldatia.com/zips/MikrotikMe/MikrotikMe.Install.exe",
+                        modProgram.DownloadMyFile("http" & IIf(gbWebServiceSecure, "s", "") & "://" & gsWebService & "/zips/MikrotikMe/MikrotikMe.Install.exe",
                                                   Environment.GetEnvironmentVariable("TEMP") & "\MikrotikMe_install.exe",
                                                   True, False)
                         bIsInstalled = False

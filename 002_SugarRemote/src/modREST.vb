@@ -360,7 +360,7 @@ Module modREST
                 End If
 
                 Dim reqparm As Specialized.NameValueCollection = New Specialized.NameValueCollection
-                reqparm.Add("sSelect", UpdateStatement.Replace("'", "''").Replace("\", "\\"))
+                reqparm.Add("sSelect", UpdateStatement)
                 Dim responsebytes As Byte() = MyWC.UploadValues(sURL, "POST", reqparm)
                 sText = New UTF8Encoding().GetString(responsebytes)
             End Using

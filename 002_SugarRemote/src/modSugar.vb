@@ -199,6 +199,36 @@ Module modSugar
         End Try
     End Function
 
+    ''' <summary>
+    ''' Writes one Sugar relation row joining Value1 (in Field1) to Value2 (in Field2). With bInsert a new
+    ''' row gets a new id, which RelationID returns; otherwise the row RelationID names is updated.
+    ''' </summary>
+    Public Function InsertOrUpdateSugarRelation(ByVal sTableName As String, ByVal sField1 As String, ByVal sValue1 As String, ByVal sField2 As String, ByVal sValue2 As String, ByRef RelationID As String, ByVal bInsert As Boolean) As Boolean
+        InsertOrUpdateSugarRelation = False
+        Try
+            Dim sID As String = RelationID
+            If bInsert Then sID = GenerateSugarID()
+            Dim sFields As New Collections.Specialized.NameValueCollection
+            sFields.Add("id", sID)
+            sFields.Add(sField1, sValue1)
+            sFields.Add(sField2, sValue2)
+            sFields.Add("date_modified", Format(DateTime.UtcNow, "yyyy-MM-dd HH:mm:ss"))
+            sFields.Add("deleted", 0)
+
+            If bInsert Then
+                sID = RESTInsert(sTableName, sFields)
+                If sID.Length > 30 And sID.Length < 40 Then
+                    RelationID = sID
+                    InsertOrUpdateSugarRelation = True
+                End If
+            Else
+                InsertOrUpdateSugarRelation = MakeZeroIfNull(RESTUpdate(sTableName, sID, sFields, "id")) = 1
+            End If
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "InsertOrUpdateSugarRelation", ex.Message, Erl())
+        End Try
+    End Function
+
     Public Function SaveVersionNumberToServer(ByVal iMajor As Integer, iMinor As Integer, iBuild As Integer, iRevision As Integer) As Boolean
         SaveVersionNumberToServer = False
 

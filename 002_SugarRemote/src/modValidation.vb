@@ -89,5 +89,38 @@ Module modValidation
             Return False
         End Try
     End Function
+    ''' <summary>
+    ''' A path with an extension is chosen as a file (sFilter, or all files when ""); any other
+    ''' path, or none, as a folder. Returns True when one was chosen into sPath.
+    ''' </summary>
+    Public Function BrowseMyFile(ByRef sPath As String, sFilter As String) As Boolean
+        Dim bRetVal As Boolean = False
+        Try
+            If IO.Path.HasExtension(sPath) Then
+                Using MyOpenFileDialog As New OpenFileDialog
+                    Dim fiFile As New IO.FileInfo(sPath)
+                    If fiFile.Directory.Exists Then MyOpenFileDialog.InitialDirectory = fiFile.DirectoryName
+                    MyOpenFileDialog.FileName = fiFile.Name
+                    If sFilter = "" Then MyOpenFileDialog.Filter = "All files (*.*)|*.*" Else MyOpenFileDialog.Filter = "My File (" & sFilter & ")|" & sFilter & "|All files (*.*)|*.*"
+                    MyOpenFileDialog.RestoreDirectory = True
+                    If MyOpenFileDialog.ShowDialog() = DialogResult.OK Then
+                        sPath = MyOpenFileDialog.FileName
+                        bRetVal = True
+                    End If
+                End Using
+            Else
+                Using MyFolderDialog As New FolderBrowserDialog
+                    MyFolderDialog.SelectedPath = sPath
+                    If MyFolderDialog.ShowDialog() = DialogResult.OK Then
+                        sPath = MyFolderDialog.SelectedPath
+                        bRetVal = True
+                    End If
+                End Using
+            End If
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "BrowseMyFile", ex.Message, Erl)
+        End Try
+        Return bRetVal
+    End Function
 
 End Module

@@ -23,24 +23,8 @@ Module modWindows
         SHGFI_LARGEICON = &H0
         SHGFI_SMALLICON = &H1
     End Enum
-    <DllImport("shell32.dll", CharSet:=CharSet.Auto)>
-    Private Function SHGetFileInfo(
-                                    ByVal pszPath As String,
-                                    ByVal dwFileAttributes As Int32,
-                                    ByRef psfi As SHFILEINFO,
-                                    ByVal cbFileInfo As Int32,
-                                    ByVal uFlags As Int32) As IntPtr
-    End Function
-
-    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
-    <DllImport("user32.dll", CharSet:=CharSet.Auto, CallingConvention:=CallingConvention.StdCall)>
-    Public Function SetWindowPos(ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal X As Integer, ByVal Y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal uFlags As Integer) As Boolean
-    End Function
     Public Const SWP_NOSIZE = &H1
     Public Const SWP_NOMOVE = &H2
-    <System.Runtime.InteropServices.DllImport("shell32.dll")>
-    Private Function SHGetKnownFolderPath(<System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPStruct)> ByVal rfid As System.Guid, ByVal dwFlags As UInt32, ByVal hToken As IntPtr, ByRef pszPath As IntPtr) As Integer
-    End Function
     ''' <summary>
     ''' Stays Nothing until SetActiveScreen finds a match, and RunMyProccess reads its WorkingArea,
     ''' so it must be set before any process is started.
@@ -249,6 +233,26 @@ Module modWindows
             bResult = True
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "CreateDesktopShortcut", ex.Message, Erl)
+        End Try
+        Return bResult
+    End Function
+    ''' <summary>
+    ''' As CreateDesktopShortcut, into the given folder, with a description; the icon is the exe's.
+    ''' </summary>
+    Public Function CreateIconShortcut(sFolder As String, sNameOfShortcut As String, sArguments As String, sDescription As String, sFullPathOfEXE As String) As Boolean
+        Dim bResult As Boolean = False
+        Try
+            Dim WshShell = CreateObject("WScript.Shell")
+            Dim link As IWshShortcut = WshShell.CreateShortcut(sFolder & "\" & sNameOfShortcut & ".lnk")
+            link.TargetPath = WshShell.ExpandEnvironmentStrings(sFullPathOfEXE)
+            link.Arguments = sArguments
+            link.Description = sDescription
+            link.WorkingDirectory = WshShell.ExpandEnvironmentStrings(New System.IO.FileInfo(sFullPathOfEXE).DirectoryName)
+            link.WindowStyle = 1 'WshNormalFocus
+            link.Save()
+            bResult = True
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "CreateIconShortcut", ex.Message, Erl)
         End Try
         Return bResult
     End Function

@@ -1,0 +1,30 @@
+#!/bin/bash
+# Builds both programs and the tests, starts the stand-ins (stubs/start.sh) and runs the tests under Mono and Xvfb.
+set -o pipefail
+cd "$(dirname "$0")"
+need=""
+for p in mono-complete xvfb xauth mariadb-server rsync curl; do dpkg -s $p >/dev/null 2>&1 || need="$need $p"; done
+if [ -n "$need" ]; then
+  export DEBIAN_FRONTEND=noninteractive
+  apt-get update -qq && apt-get install -y -qq $need >/dev/null || exit 1
+fi
+dotnet build tests/SugarRemote.Tests/SugarRemote.Tests.vbproj -nologo -v q -clp:NoSummary || exit 1
+RUNNER=$(find ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 -name xunit.console.exe | head -1)
+# The tests get a home of their own, so that their Settings.ini and logs start fresh each run.
+export NUGET_PACKAGES=${NUGET_PACKAGES:-$HOME/.nuget/packages} DOTNET_CLI_HOME=${DOTNET_CLI_HOME:-$HOME}
+export HOME=$PWD/bin/testhome MONO_IOMAP=all
+rm -rf "$HOME" && mkdir -p "$HOME"
+bash stubs/start.sh || exit 1
+rm -f bin/tests/results.xml
+timeout 1800 xvfb-run -a -s "-screen 0 1600x1200x24" mono "$RUNNER" bin/tests/SugarRemote.Tests.dll -noshadow -parallel none -xml bin/tests/results.xml
+rc=$?
+python3 - <<'PY'
+import xml.etree.ElementTree as ET
+try:
+    a = ET.parse('bin/tests/results.xml').getroot().find('assembly')
+    t, f, e = int(a.get('total')), int(a.get('failed')), int(a.get('errors'))
+    print(f"{t - f - int(a.get('skipped'))} passed, {f + e} failed")
+except Exception as ex:
+    print("0 passed, 1 failed")
+PY
+exit $rc
