@@ -1430,6 +1430,7 @@ Partial Class frmRemote
         Me.txtContactFilter.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
         Me.txtContactFilter.Name = "txtContactFilter"
         Me.txtContactFilter.Size = New System.Drawing.Size(70, 25)
+        Me.txtContactFilter.TextBox.MinimumSize = New System.Drawing.Size(70, 0) 'Mono sizes a ToolStripTextBox by its text; this keeps its width
         '
         'ToolStripLabel4
         '
@@ -1610,6 +1611,7 @@ Partial Class frmRemote
         Me.txtAccountFilter.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
         Me.txtAccountFilter.Name = "txtAccountFilter"
         Me.txtAccountFilter.Size = New System.Drawing.Size(70, 25)
+        Me.txtAccountFilter.TextBox.MinimumSize = New System.Drawing.Size(70, 0) 'Mono sizes a ToolStripTextBox by its text; this keeps its width
         '
         'ToolStripLabel6
         '

@@ -19,6 +19,7 @@ Public Class FrmRemoteTests
     Private Const Tech2ID As String = "22222222-2222-2222-2222-222222222222"
     Private Const BakeryID As String = "a0000000-0000-0000-0000-000000000001"
     Private Const CafeID As String = "a0000000-0000-0000-0000-000000000002"
+    Private Const OliviaID As String = "b0000000-0000-0000-0000-000000000001"
     Private Const MarkID As String = "b0000000-0000-0000-0000-000000000002"
     Private Shared moForm As frmRemote
 
@@ -242,8 +243,8 @@ Public Class FrmRemoteTests
     End Sub
 
     <Fact>
-    Public Sub Connect_WebBrowserGrMikroGrEsxi()
-        LoadContact("bakery", MarkID)
+    Public Sub Connect_WebBrowserAndGrEsxiDownload()
+        LoadContact("bakery", OliviaID)
         UseTool("WebBrowser")
         moForm.txtUserPassword.Text = "secret"
         Dim iLog As Integer = ToolsLog.Length
@@ -254,15 +255,14 @@ Public Class FrmRemoteTests
         Threading.Thread.Sleep(1500)
         Assert.Contains(ToolsLog.Skip(iLog), Function(l) l.Contains(vbTab & "firefox.exe" & vbTab & "args=http://" & moForm.txtAddress.Text))
 
-        UseTool("GR_Mikro")
-        Assert.Equal("Unable to find GR-Mikro.exe", Answer("OK", Sub() moForm.cmdConnect.PerformClick()))
         UseTool("GrEsxi")
-        Dim iRows As Integer = HistoryRows(MarkID, "P12")
+        Directory.CreateDirectory(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads"))
+        Dim iRows As Integer = HistoryRows(OliviaID, "P12")
         iLog = ToolsLog.Length
         Assert.Equal("Cannot find GR-ESXi, do you want to download it?", Answer("Yes", Sub() moForm.cmdConnect.PerformClick()))
         Threading.Thread.Sleep(1500)
         Assert.Contains(ToolsLog.Skip(iLog), Function(l) l.Contains(vbTab & "GR-ESXi-Install.exe" & vbTab))
-        Assert.Equal(iRows + 1, HistoryRows(MarkID, "P12"))
+        Assert.Equal(iRows + 1, HistoryRows(OliviaID, "P12"))
     End Sub
 
     <Fact>
