@@ -106,6 +106,8 @@ gsSugarPassword=F3fQwqqHaxeJdALIXMPRzg==
 gsWebService=127.0.0.1:$WEBPORT
 gsWebServicePath=http://127.0.0.1:$WEBPORT/sugarcrm/rest/
 gsSugarURL=http://127.0.0.1:$WEBPORT/sugarcrm/soap.php
+gsSecondaryWebService=127.0.0.1:$WEBPORT
+gsSecondarySugarURL=http://127.0.0.1:$WEBPORT/sugarcrm/soap.php
 gbWebServiceOverWriteSecurity=True
 gbWebServiceSecure=False
 gbCertificateAcceptAny=False

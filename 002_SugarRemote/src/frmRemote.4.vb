@@ -170,8 +170,8 @@ Partial Public Class frmRemote
                     Else
                         Dim ret As MsgBoxResult = MsgBox("Failed to connect, Try Secondary server?", vbYesNo)
                         If ret = MsgBoxResult.Yes Then
-                            gsSugarURL = "https://sugarcrm2.example/sugarcrm/soap.php"
-                            gsWebService = "sugarcrm2.example"
+                            gsSugarURL = ReadIni("Settings", "gsSecondarySugarURL", "https://sugarcrm2.example/sugarcrm/soap.php")
+                            gsWebService = ReadIni("Settings", "gsSecondaryWebService", "sugarcrm2.example")
                             lblSecondarySite.Visible = True
                             lblSecondarySiteSeperator.Visible = True
                             'now try to reconnect

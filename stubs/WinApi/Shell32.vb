@@ -6,12 +6,14 @@ Module Shell32
     Private ReadOnly mgDownloads As New Guid("{374DE290-123F-4565-9164-39C4925E467B}")
 
     ''' <summary>
-    ''' The Downloads folder is ~/Downloads; pszPath gets a CoTaskMem string that the caller frees.
+    ''' The Downloads folder is ~/Downloads (made when missing); pszPath gets a CoTaskMem string that the caller frees.
     ''' Other folders give E_FAIL.
     ''' </summary>
     Public Function SHGetKnownFolderPath(ByVal rfid As Guid, ByVal dwFlags As UInt32, ByVal hToken As IntPtr, ByRef pszPath As IntPtr) As Integer
         If rfid <> mgDownloads Then Return &H80004005
-        pszPath = Marshal.StringToCoTaskMemUni(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads"))
+        Dim sPath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads")
+        IO.Directory.CreateDirectory(sPath) ' Windows always has one
+        pszPath = Marshal.StringToCoTaskMemUni(sPath)
         Return 0
     End Function
 

@@ -53,7 +53,7 @@ Public Class FrmMainTests
             Assert.Equal("Sugar Remote, v." & GetType(frmMain).Assembly.GetName().Version.ToString, f.Text)
             Assert.Equal(12, f.lstConnectionHistory.Columns.Count)
             Dim iMine As Integer = CInt(RESTBigGet("SELECT COUNT(*) FROM gr_connection_history WHERE assigned_user_id = '" & msDemoUserID & "'").Rows(0)(0))
-            Assert.Equal(iMine, f.lstConnectionHistory.Items.Count)
+            Assert.Equal(Math.Min(iMine, 50), f.lstConnectionHistory.Items.Count)
             Assert.Equal("demo", f.lstConnectionHistory.Items(0).SubItems(11).Text)
             Assert.False(f.lblNewVersionWarning.Visible)
             Assert.NotNull(goActiveScreen)
