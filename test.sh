@@ -18,6 +18,7 @@ bash stubs/start.sh || exit 1
 rm -f bin/tests/results.xml
 timeout 1800 xvfb-run -a -s "-screen 0 1600x1200x24" mono "$RUNNER" bin/tests/SugarRemote.Tests.dll -noshadow -parallel none -xml bin/tests/results.xml
 rc=$?
+bash stubs/start.sh stop >/dev/null
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
 try:
