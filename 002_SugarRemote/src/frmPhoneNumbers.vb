@@ -90,8 +90,4 @@ Public Class frmPhoneNumbers
         Me.Close()
     End Sub
 
-    Private Function SqlText(oValue As Object) As String
-        Return Convert.ToString(oValue).Replace("\", "\\").Replace("'", "''")
-    End Function
-
 End Class

@@ -196,8 +196,4 @@ Module modDataInAndOut
         Return bReturn
     End Function
 
-    Private Function SqlText(oValue As Object) As String
-        Return Convert.ToString(oValue).Replace("\", "\\").Replace("'", "''")
-    End Function
-
 End Module

@@ -81,8 +81,4 @@ Module modPhone
         End Try
     End Sub
 
-    Private Function SqlText(oValue As Object) As String
-        Return Convert.ToString(oValue).Replace("\", "\\").Replace("'", "''")
-    End Function
-
 End Module

@@ -1303,7 +1303,7 @@ Module modProgram
         End Try
     End Sub
 
-    Private Function SqlText(oValue As Object) As String
+    Friend Function SqlText(oValue As Object) As String
         Return Convert.ToString(oValue).Replace("\", "\\").Replace("'", "''")
     End Function
 

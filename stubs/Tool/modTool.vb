@@ -16,7 +16,15 @@ Module modTool
         End If
         Dim sFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "SugarRemote")
         Directory.CreateDirectory(sFolder)
-        File.AppendAllText(Path.Combine(sFolder, "tools.log"), Date.Now.ToString("yyyy-MM-dd HH:mm:ss") & vbTab & sName & vbTab & "args=" & String.Join(" ", args) & vbTab & "stdin=" & sInput & vbLf)
+        Dim sLine As String = Date.Now.ToString("yyyy-MM-dd HH:mm:ss") & vbTab & sName & vbTab & "args=" & String.Join(" ", args) & vbTab & "stdin=" & sInput & vbLf
+        For iTry As Integer = 1 To 50 ' several stand-ins started at once take turns with the file
+            Try
+                File.AppendAllText(Path.Combine(sFolder, "tools.log"), sLine)
+                Exit For
+            Catch ex As IOException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
     End Sub
 
 End Module

@@ -44,20 +44,6 @@ Public Class FrmRemoteTests
         gsUserID = DemoID : gsUserName = "demo"
     End Sub
 
-    Private Shared Sub WhenShown(Of T As Form)(ByVal DoThis As Action(Of T))
-        Dim oTimer As New Timer With {.Interval = 100}
-        AddHandler oTimer.Tick, Sub()
-                                    For Each f As Form In Application.OpenForms
-                                        If TypeOf f Is T AndAlso f.Visible Then
-                                            oTimer.Stop()
-                                            DoThis(DirectCast(f, T))
-                                            Exit For
-                                        End If
-                                    Next
-                                End Sub
-        oTimer.Start()
-    End Sub
-
     ''' <summary>Runs DoThis, answering the message box it shows with sButton; gives the message ("" when none showed).</summary>
     Private Shared Function Answer(ByVal sButton As String, ByVal DoThis As Action) As String
         Dim sMessage As String = "", bDone As Boolean = False, bAnswered As Boolean = False
@@ -94,11 +80,6 @@ Public Class FrmRemoteTests
         Raise(oBox, "OnKeyUp", New KeyEventArgs(Keys.A))
         If oKey <> Keys.None Then Raise(oBox, "OnKeyDown", New KeyEventArgs(oKey))
     End Sub
-
-    Private Shared Function Scalar(ByVal sSQL As String) As String
-        Dim oData As DataTable = RESTBigGet(sSQL)
-        Return If(oData.Rows.Count = 0, "", oData.Rows(0)(0).ToString)
-    End Function
 
     Private Shared Function ToolsLog() As String()
         Dim sFile As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "SugarRemote", "tools.log")
@@ -272,8 +253,12 @@ Public Class FrmRemoteTests
                            moForm.TeamViewerToolStripMenuItem, moForm.UVNCToolStripMenuItem, moForm.VSphereToolStripMenuItem, moForm.WinboxToolStripMenuItem, moForm.FireFoxToolStripMenuItem}
             oItem.PerformClick()
         Next
-        Threading.Thread.Sleep(2000)
-        Dim sStarted As String = String.Join("|", ToolsLog.Skip(iLog).Select(Function(l) l.Split(vbTab(0))(1)).OrderBy(Function(n) n.ToLower))
+        ' Nine programs append their lines at once: wait for all of them whole.
+        Dim oWatch As Stopwatch = Stopwatch.StartNew()
+        Do While ToolsLog.Skip(iLog).Count(Function(l) l.Contains("args=")) < 9 AndAlso oWatch.ElapsedMilliseconds < 10000
+            Threading.Thread.Sleep(200)
+        Loop
+        Dim sStarted As String = String.Join("|", ToolsLog.Skip(iLog).Where(Function(l) l.Contains("args=")).Select(Function(l) l.Split(vbTab(0))(1)).OrderBy(Function(n) n.ToLower))
         Assert.Equal("AnyDesk.exe|FileZilla.exe|firefox.exe|putty.exe|RustDesk.exe|TeamViewer.exe|vncviewer.exe|VpxClient.exe|winbox.exe", sStarted)
 
         moForm.SplitContainerMain.SplitterDistance = 500

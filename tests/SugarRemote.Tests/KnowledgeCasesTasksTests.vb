@@ -10,27 +10,6 @@ Public Class KnowledgeCasesTasksTests
         gsUserID = msDemoUserID
     End Sub
 
-    ''' <summary>When a modal form of type T opens, runs the action on it (from the dialog's own loop).</summary>
-    Private Shared Sub WhenShown(Of T As Form)(ByVal DoThis As Action(Of T))
-        Dim oTimer As New Timer With {.Interval = 100}
-        AddHandler oTimer.Tick, Sub()
-                                    For Each f As Form In Application.OpenForms
-                                        If TypeOf f Is T AndAlso f.Visible Then
-                                            oTimer.Stop()
-                                            DoThis(DirectCast(f, T))
-                                            Exit For
-                                        End If
-                                    Next
-                                End Sub
-        oTimer.Start()
-    End Sub
-
-    Private Shared Function Scalar(ByVal sSQL As String) As String
-        Dim oData As DataTable = RESTBigGet(sSQL)
-        If oData.Rows.Count = 0 Then Return ""
-        Return oData.Rows(0)(0).ToString
-    End Function
-
     Private Shared Function ListColumn(ByVal MyList As ListView, ByVal iColumn As Integer) As List(Of String)
         Return MyList.Items.Cast(Of ListViewItem).Select(Function(o) o.SubItems(iColumn).Text).ToList
     End Function

@@ -6,21 +6,6 @@ Public Class LoginSettingsTests
         UseStandIns()
     End Sub
 
-    ''' <summary>When a modal form of type T opens, runs the action on it (from the dialog's own loop).</summary>
-    Private Shared Sub WhenShown(Of T As Form)(ByVal DoThis As Action(Of T))
-        Dim oTimer As New Timer With {.Interval = 100}
-        AddHandler oTimer.Tick, Sub()
-                                    For Each f As Form In Application.OpenForms
-                                        If TypeOf f Is T AndAlso f.Visible Then
-                                            oTimer.Stop()
-                                            DoThis(DirectCast(f, T))
-                                            Exit For
-                                        End If
-                                    Next
-                                End Sub
-        oTimer.Start()
-    End Sub
-
     <Fact>
     Public Sub Login_WrongPasswordShowsWhyAndStaysOpen_RightPasswordLogsIn()
         Dim sAfterWrong As String = ""
