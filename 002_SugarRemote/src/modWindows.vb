@@ -313,7 +313,7 @@ Module modWindows
             Else
                 ' Keeps the text before the first "--" and strips the quotes, e.g. "C:\A\b.exe"
                 ' --x gives C:\A\b.exe.
-                FoundPath = FoundPath.Substring(0, InStr(FoundPath, "--") - 1)
+                If InStr(FoundPath, "--") > 0 Then FoundPath = FoundPath.Substring(0, InStr(FoundPath, "--") - 1)
                 FoundPath = FoundPath.Replace("""", "").Trim
             End If
 
