@@ -17,14 +17,19 @@ Module modTool
         Dim sFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "SugarRemote")
         Directory.CreateDirectory(sFolder)
         Dim sLine As String = Date.Now.ToString("yyyy-MM-dd HH:mm:ss") & vbTab & sName & vbTab & "args=" & String.Join(" ", args) & vbTab & "stdin=" & sInput & vbLf
-        For iTry As Integer = 1 To 50 ' several stand-ins started at once take turns with the file
+        ' Stand-ins started at once take turns: a lock file that only one can create at a time.
+        Dim sLock As String = Path.Combine(sFolder, "tools.lock")
+        Dim oLock As FileStream = Nothing
+        For iTry As Integer = 1 To 500
             Try
-                File.AppendAllText(Path.Combine(sFolder, "tools.log"), sLine)
+                oLock = New FileStream(sLock, FileMode.CreateNew)
                 Exit For
             Catch ex As IOException
-                Threading.Thread.Sleep(100)
+                Threading.Thread.Sleep(20)
             End Try
         Next
+        File.AppendAllText(Path.Combine(sFolder, "tools.log"), sLine)
+        If oLock IsNot Nothing Then oLock.Close() : File.Delete(sLock)
     End Sub
 
 End Module

@@ -255,7 +255,7 @@ Public Class FrmRemoteTests
         Next
         ' Nine programs append their lines at once: wait for all of them whole.
         Dim oWatch As Stopwatch = Stopwatch.StartNew()
-        Do While ToolsLog.Skip(iLog).Count(Function(l) l.Contains("args=")) < 9 AndAlso oWatch.ElapsedMilliseconds < 10000
+        Do While ToolsLog.Skip(iLog).Count(Function(l) l.Contains("args=")) < 9 AndAlso oWatch.ElapsedMilliseconds < 30000
             Threading.Thread.Sleep(200)
         Loop
         Dim sStarted As String = String.Join("|", ToolsLog.Skip(iLog).Where(Function(l) l.Contains("args=")).Select(Function(l) l.Split(vbTab(0))(1)).OrderBy(Function(n) n.ToLower))
