@@ -16,8 +16,13 @@ export HOME=$PWD/bin/testhome MONO_IOMAP=all
 rm -rf "$HOME" && mkdir -p "$HOME"
 bash stubs/start.sh || exit 1
 rm -f bin/tests/results.xml
-timeout 1800 xvfb-run -a -s "-screen 0 1600x1200x24" mono "$RUNNER" bin/tests/SugarRemote.Tests.dll -noshadow -parallel none -xml bin/tests/results.xml
+# A virtual screen of the tests' own, on the first free display number.
+N=90; while [ -e /tmp/.X$N-lock ] || [ -e /tmp/.X11-unix/X$N ]; do N=$((N+1)); done
+Xvfb :$N -screen 0 1600x1200x24 -nolisten tcp >/dev/null 2>&1 & XPID=$!
+for i in $(seq 100); do [ -e /tmp/.X11-unix/X$N ] && break; sleep 0.1; done
+DISPLAY=:$N timeout 1800 mono "$RUNNER" bin/tests/SugarRemote.Tests.dll -noshadow -parallel none -xml bin/tests/results.xml
 rc=$?
+kill $XPID
 bash stubs/start.sh stop >/dev/null
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
