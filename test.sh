@@ -3,7 +3,7 @@
 set -o pipefail
 cd "$(dirname "$0")"
 need=""
-for p in mono-complete xvfb xauth mariadb-server rsync curl; do dpkg -s $p >/dev/null 2>&1 || need="$need $p"; done
+for p in mono-complete xvfb xauth mariadb-server curl; do dpkg -s $p >/dev/null 2>&1 || need="$need $p"; done
 if [ -n "$need" ]; then
   export DEBIAN_FRONTEND=noninteractive
   apt-get update -qq && apt-get install -y -qq $need >/dev/null || exit 1
