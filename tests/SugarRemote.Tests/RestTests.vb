@@ -7,6 +7,7 @@ Public Class RestTests
 
     <Fact>
     Public Sub InsertReadUpdateAndDeleteAMiscRowThroughTheRestEndpoints()
+        Assert.True(RESTCheck())
         Dim sID As String = "o'k\" & Guid.NewGuid.ToString("N").Substring(0, 20)
         Dim nvc As New Specialized.NameValueCollection
         nvc.Add("id", sID)
