@@ -46,7 +46,7 @@ Public Class frmEditContact
             sSQL += "     LEFT JOIN `sugarcrm`.`contacts_cstm` ON (`contacts`.`id` = `contacts_cstm`.`id_c`) "
             sSQL += "     LEFT JOIN `sugarcrm`.`email_addr_bean_rel` ON (`contacts`.`id` = `email_addr_bean_rel`.`bean_id` AND `email_addr_bean_rel`.`deleted` = 0) "
             sSQL += "     LEFT JOIN `sugarcrm`.`email_addresses` ON (`email_addr_bean_rel`.`email_address_id` = `email_addresses`.`id`) "
-            sSQL += " WHERE (`contacts`.`id` = '" & ID.Replace("\", "\\").Replace("'", "''") & "'); "
+            sSQL += " WHERE (`contacts`.`id` = '" & SqlText(ID) & "'); "
 
             oData = RESTBigGet(sSQL)
 

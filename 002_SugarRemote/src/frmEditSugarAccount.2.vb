@@ -560,10 +560,10 @@ Partial Public Class frmEditSugarAccount
             sqlSELECT += " SELECT `gr_miscellaneous`.`id`, `gr_miscellaneous`.`name`, `gr_miscellaneous`.`value_1`, `gr_miscellaneous`.`value_2` "
             sqlSELECT += " FROM `sugarcrm`.`gr_miscellaneous_accounts_c` "
             sqlSELECT += " INNER JOIN `sugarcrm`.`gr_miscellaneous` ON (`gr_miscellaneous_accounts_c`.`gr_miscellaneous_accountsgr_miscellaneous_idb` = `gr_miscellaneous`.`id`) "
-            sqlSELECT += " WHERE (`gr_miscellaneous_accounts_c`.`gr_miscellaneous_accountsaccounts_ida` = '" & lblID.Text.Replace("\", "\\").Replace("'", "''") & "' "
+            sqlSELECT += " WHERE (`gr_miscellaneous_accounts_c`.`gr_miscellaneous_accountsaccounts_ida` = '" & SqlText(lblID.Text) & "' "
             sqlSELECT += "     AND `gr_miscellaneous_accounts_c`.`deleted` = 0 AND `gr_miscellaneous`.`deleted` = 0) "
             If txtMiscSearch.Text.Trim <> "" Then
-                sqlSELECT += " AND (CONCAT_WS(' ', `gr_miscellaneous`.`name`, `gr_miscellaneous`.`value_1`, `gr_miscellaneous`.`value_2`) LIKE '%" & txtMiscSearch.Text.Trim.Replace("\", "\\").Replace("'", "''") & "%') "
+                sqlSELECT += " AND (CONCAT_WS(' ', `gr_miscellaneous`.`name`, `gr_miscellaneous`.`value_1`, `gr_miscellaneous`.`value_2`) LIKE '%" & SqlText(txtMiscSearch.Text.Trim) & "%') "
             End If
             sqlSELECT += " ORDER BY `gr_miscellaneous`.`name` ASC; "
 

@@ -37,7 +37,7 @@ Public Class frmKnowledge
         Dim bReturnValue As Boolean = False
         Dim dt As New DataTable
         Try
-            Dim sID As String = msKnowledgeID.Replace("\", "\\").Replace("'", "''")
+            Dim sID As String = SqlText(msKnowledgeID)
             Dim sSQL As String = ""
             sSQL += " SELECT `gr_knowledge`.`name`, `gr_knowledge`.`description` "
             sSQL += " FROM `sugarcrm`.`gr_knowledge` "

@@ -41,10 +41,10 @@ Public Class frmMisc
             sSQL += "     LEFT JOIN `sugarcrm`.`accounts` ON (`gr_miscellaneous_accounts_c`.`gr_miscellaneous_accountsaccounts_ida` = `accounts`.`id`) "
             sSQL += " WHERE (`gr_miscellaneous`.`deleted` = 0) "
             If msAccountID <> "" Then
-                sSQL += " AND (`gr_miscellaneous_accounts_c`.`gr_miscellaneous_accountsaccounts_ida` = '" & msAccountID.Replace("\", "\\").Replace("'", "''") & "') "
+                sSQL += " AND (`gr_miscellaneous_accounts_c`.`gr_miscellaneous_accountsaccounts_ida` = '" & SqlText(msAccountID) & "') "
             End If
             If txtSearch.Text.Trim <> "" Then
-                sSQL += " AND (CONCAT_WS(' ', `gr_miscellaneous`.`name`, `gr_miscellaneous`.`value_1`, `gr_miscellaneous`.`value_2`, `accounts`.`name`) LIKE '%" & txtSearch.Text.Trim.Replace("\", "\\").Replace("'", "''") & "%') "
+                sSQL += " AND (CONCAT_WS(' ', `gr_miscellaneous`.`name`, `gr_miscellaneous`.`value_1`, `gr_miscellaneous`.`value_2`, `accounts`.`name`) LIKE '%" & SqlText(txtSearch.Text.Trim) & "%') "
             End If
             sSQL += " ORDER BY `accounts`.`name` ASC, `gr_miscellaneous`.`name` ASC; "
 

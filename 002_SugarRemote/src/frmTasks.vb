@@ -33,7 +33,7 @@ Public Class frmTasks
             Dim sSQL As String = ""
             sSQL += " SELECT `id`, `date_entered`, `date_modified`, `name`, `status`, `percent_complete`, `priority` "
             sSQL += " FROM `sugarcrm`.`project_task` "
-            sSQL += " WHERE `deleted` = 0 AND `assigned_user_id` = '" & gsUserID.Replace("\", "\\").Replace("'", "''") & "' "
+            sSQL += " WHERE `deleted` = 0 AND `assigned_user_id` = '" & SqlText(gsUserID) & "' "
             sSQL += " ORDER BY `date_modified` DESC "
             dt = RESTBigGet(sSQL)
             For x As Integer = 0 To dt.Rows.Count - 1

@@ -237,7 +237,7 @@ Module modWindows
         Return bResult
     End Function
     ''' <summary>
-    ''' As CreateDesktopShortcut, into the given folder, with a description; the icon is the exe's.
+    ''' As CreateDesktopShortcut, into the given folder, with a description.
     ''' </summary>
     Public Function CreateIconShortcut(sFolder As String, sNameOfShortcut As String, sArguments As String, sDescription As String, sFullPathOfEXE As String) As Boolean
         Dim bResult As Boolean = False
