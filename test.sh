@@ -15,22 +15,20 @@ export NUGET_PACKAGES=${NUGET_PACKAGES:-$HOME/.nuget/packages} DOTNET_CLI_HOME=$
 export HOME=$PWD/bin/testhome MONO_IOMAP=all
 rm -rf "$HOME" && mkdir -p "$HOME"
 bash stubs/start.sh || exit 1
-rm -f bin/tests/results.xml
 # A virtual screen of the tests' own, on the first free display number.
 N=90; while [ -e /tmp/.X$N-lock ] || [ -e /tmp/.X11-unix/X$N ]; do N=$((N+1)); done
 Xvfb :$N -screen 0 1600x1200x24 -nolisten tcp >/dev/null 2>&1 & XPID=$!
 for i in $(seq 100); do [ -e /tmp/.X11-unix/X$N ] && break; sleep 0.1; done
-DISPLAY=:$N timeout 1800 mono "$RUNNER" bin/tests/SugarRemote.Tests.dll -noshadow -parallel none -xml bin/tests/results.xml
-rc=$?
+LOG=bin/tests/run.log
+DISPLAY=:$N timeout 1800 mono "$RUNNER" bin/tests/SugarRemote.Tests.dll -noshadow -parallel none -verbose >$LOG 2>&1 & RPID=$!
+# Mono can hang unloading the tests' domain after the last test: a minute after "Finished:" it is stopped.
+while kill -0 $RPID 2>/dev/null && ! grep -q "^  Finished:" $LOG; do sleep 2; done
+for i in $(seq 60); do kill -0 $RPID 2>/dev/null || break; sleep 1; done
+pkill -KILL -P $RPID 2>/dev/null; wait $RPID 2>/dev/null
 kill $XPID
 bash stubs/start.sh stop >/dev/null
-python3 - <<'PY'
-import xml.etree.ElementTree as ET
-try:
-    a = ET.parse('bin/tests/results.xml').getroot().find('assembly')
-    t, f, e = int(a.get('total')), int(a.get('failed')), int(a.get('errors'))
-    print(f"{t - f - int(a.get('skipped'))} passed, {f + e} failed")
-except Exception as ex:
-    print("0 passed, 1 failed")
-PY
-exit $rc
+cat $LOG
+FAILED=$(grep -c '\[FAIL\]$' $LOG); RAN=$(grep -c '\[FINISHED\]' $LOG)
+grep -q "^  Finished:" $LOG || FAILED=$((FAILED+1))
+echo "$((RAN-FAILED)) passed, $FAILED failed"
+[ "$FAILED" = 0 ] && [ "$RAN" -gt 0 ]
