@@ -4,7 +4,7 @@
 # Without a DISPLAY the window opens on a virtual screen (xvfb-run).
 cd "$(dirname "$0")"
 dotnet build 001_RDP/src/RDP.vbproj -nologo -v q -clp:NoSummary || exit 1
-export MONO_IOMAP=all
+export MONO_IOMAP=all TEMP=${TEMP:-${TMPDIR:-/tmp}}
 X=(); [ -z "$DISPLAY" ] && X=(xvfb-run -a -s "-screen 0 1600x1200x24")
 if [ "$1" = rdp ]; then shift; exec "${X[@]}" mono bin/rdp.exe "$@"; fi
 bash stubs/start.sh || exit 1

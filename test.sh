@@ -12,7 +12,7 @@ dotnet build tests/SugarRemote.Tests/SugarRemote.Tests.vbproj -nologo -v q -clp:
 RUNNER=$(find ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 -name xunit.console.exe | head -1)
 # The tests get a home of their own, so that their Settings.ini and logs start fresh each run.
 export NUGET_PACKAGES=${NUGET_PACKAGES:-$HOME/.nuget/packages} DOTNET_CLI_HOME=${DOTNET_CLI_HOME:-$HOME}
-export HOME=$PWD/bin/testhome MONO_IOMAP=all
+export HOME=$PWD/bin/testhome MONO_IOMAP=all TEMP=${TEMP:-${TMPDIR:-/tmp}}
 rm -rf "$HOME" && mkdir -p "$HOME"
 bash stubs/start.sh || exit 1
 # A virtual screen of the tests' own, on the first free display number.

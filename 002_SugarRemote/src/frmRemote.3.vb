@@ -119,7 +119,8 @@ Partial Public Class frmRemote
             If txtSearchSomething.Text.Trim = "" Then Exit Sub
             lstSearchAnything.Items.Clear()
             lstSearchAnything.View = View.Details
-            Dim str As String = EscapeSqlLiteral(txtSearchSomething.Text)
+            ' Only the backslashes here: BuildMyWhereStatement doubles the quotes.
+            Dim str As String = txtSearchSomething.Text.Replace("\", "\\")
             Dim sSelectStatement As String = ""
             sSelectStatement += " SELECT `accounts`.`id` AS AccountID, `contacts`.`id` AS `ContactID`, `gr_corporations`.`name` AS `CorpName`, `accounts_cstm`.`reference_number_c`, `accounts`.`name` AS `AccountName`, `contacts`.`first_name`, `contacts`.`last_name`, `accounts`.`phone_office`, `accounts`.`phone_fax` AS `AccountFax`, `accounts_cstm`.`phone_alternate_name_c`, `accounts`.`phone_alternate`  "
             sSelectStatement += "     , `accounts_cstm`.`phone_data_extension_c`, `accounts_cstm`.`phone_data_c`, `accounts_cstm`.`phone_mobile_name_c`, `accounts_cstm`.`phone_mobile_c`, `accounts_cstm`.`phone_pager_name_c`, `accounts_cstm`.`phone_pager_c`, `contacts`.`phone_home`, `contacts`.`phone_mobile`, `contacts`.`phone_work`, `contacts`.`phone_other`, `contacts`.`phone_fax`, `contacts_cstm`.`phone_extention_c`, `email_addresses`.`email_address`  "

@@ -237,24 +237,19 @@ Module modWindows
         Return bResult
     End Function
     ''' <summary>
-    ''' As CreateDesktopShortcut, into the given folder, with a description.
+    ''' As CreateDesktopShortcut, into the given folder, with a description. A shortcut that can't be
+    ''' written throws to the caller, which keeps its form open.
     ''' </summary>
     Public Function CreateIconShortcut(sFolder As String, sNameOfShortcut As String, sArguments As String, sDescription As String, sFullPathOfEXE As String) As Boolean
-        Dim bResult As Boolean = False
-        Try
-            Dim WshShell = CreateObject("WScript.Shell")
-            Dim link As IWshShortcut = WshShell.CreateShortcut(sFolder & "\" & sNameOfShortcut & ".lnk")
-            link.TargetPath = WshShell.ExpandEnvironmentStrings(sFullPathOfEXE)
-            link.Arguments = sArguments
-            link.Description = sDescription
-            link.WorkingDirectory = WshShell.ExpandEnvironmentStrings(New System.IO.FileInfo(sFullPathOfEXE).DirectoryName)
-            link.WindowStyle = 1 'WshNormalFocus
-            link.Save()
-            bResult = True
-        Catch ex As Exception
-            WriteToErrorLog(msModuleName, "CreateIconShortcut", ex.Message, Erl)
-        End Try
-        Return bResult
+        Dim WshShell = CreateObject("WScript.Shell")
+        Dim link As IWshShortcut = WshShell.CreateShortcut(sFolder & "\" & sNameOfShortcut & ".lnk")
+        link.TargetPath = WshShell.ExpandEnvironmentStrings(sFullPathOfEXE)
+        link.Arguments = sArguments
+        link.Description = sDescription
+        link.WorkingDirectory = WshShell.ExpandEnvironmentStrings(New System.IO.FileInfo(sFullPathOfEXE).DirectoryName)
+        link.WindowStyle = 1 'WshNormalFocus
+        link.Save()
+        Return True
     End Function
     ''' <summary>
     ''' Only a space triggers quoting, e.g. C:\Program Files\a.exe becomes "C:\Program Files\a.exe".

@@ -24,12 +24,12 @@ INSERT INTO `gr_corporations_accounts_c` (`id`, `date_modified`, `deleted`, `gr_
 INSERT INTO `contacts` (`id`, `title`, `first_name`, `last_name`, `phone_work`, `phone_mobile`, `phone_home`, `phone_other`, `phone_fax`, `description`, `date_entered`, `deleted`) VALUES
  ('b0000000-0000-0000-0000-000000000001', 'Owner', 'Olivia', 'Baker', '555-0111', '555-0112', '555-0113', '', '', 'Owner of the bakery', '2024-01-02 09:00:00', 0),
  ('b0000000-0000-0000-0000-000000000002', 'Manager', 'Mark', 'Miller', '555-0121', '555-0122', '', '555-0123', '', '', '2024-01-02 09:00:00', 0),
- ('b0000000-0000-0000-0000-000000000003', 'Barista', 'Chloe', 'Cooper', '555-0211', '555-0212', '', '', '', '', '2024-01-02 09:00:00', 0);
+ ('b0000000-0000-0000-0000-000000000003', 'Barista', 'Chloe', 'O''Neil', '555-0211', '555-0212', '', '', '', '', '2024-01-02 09:00:00', 0);
 
 INSERT INTO `contacts_cstm` (`id_c`, `phone_extention_c`, `contact_ip_address_c`, `internet_ip_address_c`, `defaultconnectiontype_c`, `windows_logon_name_c`, `windows_logon_password_c`, `anydeskid_c`, `anydeskpassword_c`, `teamviewer_id_c`, `rustdesk_id_c`) VALUES
  ('b0000000-0000-0000-0000-000000000001', '12', '127.0.0.1', '127.0.0.1', 'AnyDesk', 'obaker', 'OliviaPass', '445566778', 'OliviaAny', '', ''),
  ('b0000000-0000-0000-0000-000000000002', '', '127.0.0.1', '127.0.0.1', 'RemoteDesktop', 'mmiller', 'MarkPass', '556677889', '', '', '777888999'),
- ('b0000000-0000-0000-0000-000000000003', '', '127.0.0.1', '127.0.0.1', 'AnyDesk', 'ccooper', 'ChloePass', '667788990', 'ChloeAny', '', '');
+ ('b0000000-0000-0000-0000-000000000003', '', '127.0.0.1', '127.0.0.1', 'AnyDesk', 'coneil', 'ChloePass', '667788990', 'ChloeAny', '', '');
 
 INSERT INTO `accounts_contacts` (`id`, `contact_id`, `account_id`, `date_modified`, `deleted`) VALUES
  ('ac000000-0000-0000-0000-000000000001', 'b0000000-0000-0000-0000-000000000001', 'a0000000-0000-0000-0000-000000000001', '2024-01-02 09:00:00', 0),

@@ -118,7 +118,7 @@ Public Class FrmMainTests
                     Fire(f.TimerRemoteCommand, "OnTick")
                     Assert.False(f.RemoteCommandActive.Visible)
                 Next
-                Assert.Equal("Chloe Cooper", oRemote.lblRemoteName.Text)
+                Assert.Equal("Chloe O'Neil", oRemote.lblRemoteName.Text)
                 Assert.Equal("Northwind Cafe", oRemote.lstAccounts.SelectedItems(0).SubItems(2).Text)
             End Using
         Finally

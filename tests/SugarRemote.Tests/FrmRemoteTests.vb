@@ -133,6 +133,12 @@ Public Class FrmRemoteTests
     End Sub
 
     <Fact>
+    Public Sub SearchAnything_WordWithAnApostrophe_FindsTheContact()
+        TypeInto(moForm.txtSearchSomething, "O'Neil", Keys.Enter)
+        Assert.Equal({"b0000000-0000-0000-0000-000000000003"}, moForm.lstSearchAnything.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray)
+    End Sub
+
+    <Fact>
     Public Sub LoadAccount_FillsContactsRecordFilterAndSort()
         LoadAccount("bakery")
         Assert.Equal("AnyDesk", moForm.cboUsing.Text)

@@ -117,6 +117,26 @@ Public Class RdpTests
     End Sub
 
     <Fact>
+    Public Sub MissingFolderKeepsTheDialogOpenAndWritesNothing()
+        Dim MyForm As frmRDP = OpenRdp("127.0.0.1:1")
+        Dim sFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "rdptest_" & Guid.NewGuid.ToString("N"))
+        Dim bStillOpen As Boolean = False
+        Try
+            OnDialog(Sub(MyDialog)
+                         MyDialog.txtFolderToSaveShortcut.Text = sFolder
+                         MyDialog.cmdCreateShortCut.PerformClick()
+                         bStillOpen = MyDialog.Visible
+                         MyDialog.cmdCancel.PerformClick()
+                     End Sub)
+            MyForm.Button1.PerformClick()
+            Assert.True(bStillOpen)
+            Assert.Empty(IO.Directory.GetFileSystemEntries(IO.Path.GetTempPath(), IO.Path.GetFileName(sFolder) & "*"))
+        Finally
+            MyForm.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub EmptyFolderTurnsPinkAndSavesNothing()
         Dim MyForm As frmRDP = OpenRdp("127.0.0.1:1")
         Dim bStillOpen As Boolean = False
