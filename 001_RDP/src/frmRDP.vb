@@ -69,18 +69,16 @@ L0:
 
     Private Sub MapDrives(bMap As Boolean)
         Try
-            ' Drive redirection is only reachable through this interface. When bMap is False
-            ' nothing is reset, so drives already marked stay redirected.
+            ' Drive redirection is only reachable through this interface. With bMap False the
+            ' drives are unmarked, so unchecking the box stops the sharing on reconnect.
             Dim client As MSTSCLib.IMsRdpClientNonScriptable5 = DirectCast(Me.rdp.GetOcx(), MSTSCLib.IMsRdpClientNonScriptable5)
-            If bMap Then
-                Dim MyDrive As MSTSCLib.IMsRdpDrive
-                ' With a DriveCount of 0 the loop does nothing.
-                For i As Integer = 0 To client.DriveCollection.DriveCount - 1
-                    MyDrive = client.DriveCollection(i)
-                    MyDrive.RedirectionState = True
-                Next
-                client.RedirectDynamicDrives = True
-            End If
+            Dim MyDrive As MSTSCLib.IMsRdpDrive
+            ' With a DriveCount of 0 the loop does nothing.
+            For i As Integer = 0 To client.DriveCollection.DriveCount - 1
+                MyDrive = client.DriveCollection(i)
+                MyDrive.RedirectionState = bMap
+            Next
+            client.RedirectDynamicDrives = bMap
         Catch ex As Exception
             Debug.Print(ex.Message)
         End Try
@@ -131,7 +129,7 @@ L0:
             SetSmartResize(Me.chkSmartResize.Checked)
 
             If Me.txtDomain.Text = "" Then sDomainUser = Me.txtUser.Text Else sDomainUser = Me.txtDomain.Text & "\" & Me.txtUser.Text
-            Me.rdp.UserName = Me.txtUser.Text
+            Me.rdp.UserName = sDomainUser
             msRdpClient.ClearTextPassword = Me.txtPassword.Text
 
 
@@ -162,6 +160,7 @@ L0:
     End Function
     Private Sub rdp_OnConnected(sender As Object, e As EventArgs) Handles rdp.OnConnected
         SetStatus("Connected", Color.LightGreen)
+        Me.rdp.UseWaitCursor = False
         Me.Cursor = Cursors.Default
         Timer1.Enabled = False
         Me.ProgressBarLoading.Visible = False
@@ -304,7 +303,10 @@ L0:
     End Sub
 
     Private Sub rdp_OnFatalError(sender As Object, e As AxMSTSCLib.IMsTscAxEvents_OnFatalErrorEvent) Handles rdp.OnFatalError
-        Me.GroupBox1.Visible = False
+        ' As after a disconnect, the bar stops and the menu is shown so staff can reconnect.
+        Timer1.Enabled = False
+        Me.ProgressBarLoading.Visible = False
+        Me.GroupBox1.Visible = True
         Me.rdp.UseWaitCursor = False
         Me.Cursor = Cursors.Default
     End Sub

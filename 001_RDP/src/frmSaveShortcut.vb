@@ -76,6 +76,7 @@ Public Class frmSaveShortcut
             txtPathOfExe.Text = gsPathOfRdp_exe
 
             Me.ShowDialog(CallingForm)
+            bRetVal = mbOK
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "LoadTheForm", ex.Message, Erl)
         End Try

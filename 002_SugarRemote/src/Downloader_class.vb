@@ -3,6 +3,8 @@ Public Class Downloader_class
     Private WithEvents wc As New Net.WebClient
     Private moProgressbar As Object
     Private moStatusLabel As Object
+    Private mbDownloadDone As Boolean = False
+    Private mbDownloadFailed As Boolean = False
 #Disable Warning IDE1006 ' Benennungsstile
     Private Sub Wait(WaitInSeconds As Integer)
 #Enable Warning IDE1006 ' Benennungsstile
@@ -64,9 +66,12 @@ Public Class Downloader_class
                 Exit Sub
             End If
 
-            While (wc IsNot Nothing And wc.IsBusy = True)
+            ' The completed event can come after IsBusy clears, so its result is waited for too.
+            While (wc IsNot Nothing And wc.IsBusy = True) Or Not mbDownloadDone
 11:             Wait(1)
             End While
+            ' A failed download is not run; its status stays on the label.
+            If mbDownloadFailed Then Exit Sub
 12:         If RunTargetAfter = True Then
                 SetStatus("Running Download...", System.Drawing.Color.Yellow)
                 If sTarget.Contains(":\") Then
@@ -98,9 +103,15 @@ Public Class Downloader_class
     End Sub
 
     Private Sub wc_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles wc.DownloadFileCompleted
+        mbDownloadFailed = e.Error IsNot Nothing
+        mbDownloadDone = True
         Try
             moProgressbar.Visible = False
             moProgressbar.Value = 0
+            If mbDownloadFailed Then
+                SetStatus("Download Failed: " & e.Error.Message, System.Drawing.Color.LightPink)
+                Exit Sub
+            End If
             SetStatus("Download Complete.")
             Me.Finalize()
         Catch ex As Exception
@@ -117,7 +128,10 @@ Public Class Downloader_class
 
         Try
             response = request.GetResponse()
-            Select Case response.StatusCode.ToString
+            ' Closed at once, so the connection goes back to the pool for the download itself.
+            Dim sStatus As String = response.StatusCode.ToString
+            response.Close()
+            Select Case sStatus
                 Case "OK"
                     Return True
                 Case Else

@@ -8,6 +8,8 @@ Public Class TransparentMoveResize_class
     ''' WithEvents means that assigning MyForm moves every handler below to the new form.
     ''' </summary>
     Private WithEvents moMyForm As Form
+    ' Set between ResizeBegin and ResizeEnd, while each size step must keep the form translucent.
+    Private mbResizing As Boolean = False
     Public Property MyForm As Form
         Set(value As Form)
             moMyForm = value
@@ -41,10 +43,12 @@ Public Class TransparentMoveResize_class
     ''' after moves as well.
     ''' </summary>
     Private Sub moMyForm_ResizeEnd(sender As Object, e As EventArgs) Handles moMyForm.ResizeEnd
+        mbResizing = False
         moMyForm.Opacity = 100
     End Sub
 
     Private Sub moMyForm_ResizeBegin(sender As Object, e As EventArgs) Handles moMyForm.ResizeBegin
+        mbResizing = True
         If gbTransparentWhileMoving Then
             moMyForm.Opacity = gdTransparentLevel
         End If
@@ -55,12 +59,12 @@ Public Class TransparentMoveResize_class
     End Sub
 
     Private Sub moMyForm_SizeChanged(sender As Object, e As EventArgs) Handles moMyForm.SizeChanged
-        moMyForm.Opacity = 100
+        If Not mbResizing Then moMyForm.Opacity = 100
     End Sub
 
     Private Sub moMyForm_StyleChanged(sender As Object, e As EventArgs) Handles moMyForm.StyleChanged
         ' Setting Opacity raises StyleChanged again under Mono, so it is set only when not yet opaque.
-        If moMyForm.Opacity < 1 Then moMyForm.Opacity = 100
+        If moMyForm.Opacity < 1 And Not mbResizing Then moMyForm.Opacity = 100
     End Sub
 
     Private Sub moMyForm_SystemColorsChanged(sender As Object, e As EventArgs) Handles moMyForm.SystemColorsChanged

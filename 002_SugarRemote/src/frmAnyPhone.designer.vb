@@ -109,7 +109,6 @@ Partial Class frmAnyPhone
         '
         'cmdStop
         '
-        Me.cmdStop.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.cmdStop.Location = New System.Drawing.Point(214, 161)
         Me.cmdStop.Name = "cmdStop"
         Me.cmdStop.Size = New System.Drawing.Size(128, 23)

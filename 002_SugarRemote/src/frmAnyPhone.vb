@@ -8,6 +8,7 @@ Public Class frmAnyPhone
     Dim FormOK As Boolean = False
     Dim mbStopLoadingTheList As Boolean = False
     Dim mbPressedEnter As Boolean = False
+    Dim miLoadCount As Integer = 0
 
     Private Sub SetList()
         With lstAccounts
@@ -100,6 +101,9 @@ Public Class frmAnyPhone
 
 
         Dim ldt As New DataTable
+        ' A load started from DoEvents below ends this one, so their rows are not mixed.
+        miLoadCount += 1
+        Dim iThisLoad As Integer = miLoadCount
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -170,7 +174,7 @@ Public Class frmAnyPhone
 
                     My.Application.DoEvents()
 
-                    If mbStopLoadingTheList Then
+                    If mbStopLoadingTheList Or iThisLoad <> miLoadCount Then
                         Exit For
                     End If
 

@@ -209,10 +209,9 @@ Public Class frmBellPortal
                         hElement.InvokeMember("click")
                     End If
                 Next 'hElement
-                ' Waits for the post-login page by substring, and mbLoggedIn is set once this
-                ' returns, whether or not the page matched in time.
+                ' Waits for the post-login page by substring; mbLoggedIn is set only when it came.
                 WaitForPageToComplete("https://www40.interaction.bell.ca/portal/template.jser", False)
-                mbLoggedIn = True
+                mbLoggedIn = InStr(WebBrowser1.Tag, "https://www40.interaction.bell.ca/portal/template.jser") > 0
             Catch ex As Exception
 
             End Try

@@ -34,9 +34,10 @@ Public Class frmCredentials
             ' there.
             Me.Visible = False
             Wait(0)
-            My.Computer.Keyboard.SendKeys(sText)
+            My.Computer.Keyboard.SendKeys(SendKeysLiteral(sText))
             Me.Visible = True
         Catch ex As Exception
+            Me.Visible = True
             Debug.Print(ex.Message)
         End Try
     End Sub
@@ -68,19 +69,20 @@ Public Class frmCredentials
             ' A blank or whitespace-only field is skipped along with its TAB or Enter, so with no
             ' user name the password goes to whichever box has focus.
             If Me.txtUser.Text.Trim <> "" Then
-                My.Computer.Keyboard.SendKeys(Me.txtUser.Text)
+                My.Computer.Keyboard.SendKeys(SendKeysLiteral(Me.txtUser.Text))
                 Wait(1)
                 My.Computer.Keyboard.SendKeys(vbTab)
                 Wait(1)
             End If
             If Me.txtPassword.Text.Trim <> "" Then
-                My.Computer.Keyboard.SendKeys(Me.txtPassword.Text)
+                My.Computer.Keyboard.SendKeys(SendKeysLiteral(Me.txtPassword.Text))
                 Wait(1)
                 My.Computer.Keyboard.SendKeys(vbCr)
                 Wait(1)
             End If
             Me.Visible = True
         Catch ex As Exception
+            Me.Visible = True
             Debug.Print(ex.Message)
         End Try
     End Sub

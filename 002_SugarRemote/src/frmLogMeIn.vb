@@ -138,8 +138,6 @@ Public Class frmLogMeIn
                 End If
                 WebBrowser1.Navigate("https://accounts.logme.in/logout.aspx?clusterid=03&returnurl=https%3a%2f%2fsecure.logmein.com%2ffederated%2floginsso.aspx&headerframe=https%3a%2f%2fsecure.logmein.com%2ffederated%2fresources%2fheaderframe.aspx&productframe=https%3a%2f%2fsecure.logmein.com%2fcommon%2fpages%2fcls%2flogin.aspx&lang=en-US&skin=logmein&regtype=R&trackingproducttype=2&trackinguniqueid=7e76d1f6-54ed-449a-b1c0-c211ee172595&socialloginenabled=0")
                 Call WaitForPageToComplete(WebBrowser1, "loggedout", False)
-                mbOkToClose = True
-                Me.Close()
                 If WebBrowser1.Url.ToString = "https://secure.logmein.com/central/Central.aspx" Then
                     'do nothing
                 Else

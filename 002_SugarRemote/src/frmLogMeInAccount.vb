@@ -208,7 +208,7 @@ Public Class frmLogMeInAccount
             WebBrowser1.Document.All.Item("btnSubmit").InvokeMember("click")
             WaitForPageToComplete("https://secure.logmein.com/central/Central.aspx", True)
 
-            lblLoggedOnAccount.Text = "Logged on Account"
+            If WebBrowser1.Tag = "https://secure.logmein.com/central/Central.aspx" Then lblLoggedOnAccount.Text = "Logged on Account"
 
         Catch ex As Exception
             lblLoggedOnAccount.Text = "NOT Logged on Account"
@@ -356,7 +356,7 @@ ExitMe:
     End Sub
 
     Private Sub cboContact_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboContact.SelectedIndexChanged
-        Call LoadListOfContactsFromMySQL(cboContact.Items.Item(cboContact.SelectedIndex).Value, cboContact.Items.Item(cboContact.SelectedIndex).Text)
+        If cboContact.SelectedIndex >= 0 Then Call LoadListOfContactsFromMySQL(cboContact.Items.Item(cboContact.SelectedIndex).Value, cboContact.Items.Item(cboContact.SelectedIndex).Text)
 
         cmdCreateContact.Enabled = cboContact.SelectedIndex > 0
         If cboContact.SelectedIndex > 0 Then
@@ -456,7 +456,7 @@ ExitMe:
     End Sub
 
     Private Sub DeleteToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
-        If ConfirmDeletion("") Then
+        If lstUsers.SelectedItems.Count > 0 AndAlso ConfirmDeletion("") Then
             If ConfirmDeletion("ARE YOU SURE ??") Then
                 Call DeleteMyRow("tblProfilesContacts", lstUsers.SelectedItems(0).SubItems(0).Text)
                 Call cboContact_SelectedIndexChanged(Nothing, Nothing)

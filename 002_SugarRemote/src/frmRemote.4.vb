@@ -251,7 +251,7 @@ Partial Public Class frmRemote
 
     Private Sub lstAccounts_KeyDown(sender As Object, e As KeyEventArgs) Handles lstAccounts.KeyDown
 
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso lstAccounts.SelectedItems.Count > 0 Then
             Call LoadAccountAndContactListsFromSelectedListview(lstAccounts)
             Call LoadList_Contacts(lstAccounts.SelectedItems(0).SubItems(0).Text, "", False)
             ListViewBoldMyRow(sender)
@@ -279,7 +279,7 @@ Partial Public Class frmRemote
                     End If
                 End If
             End If
-            RcCallAccount.Visible = sender.SelectedItems.Count > 0
+            If sender.SelectedItems.Count = 0 Then RcCallAccount.Visible = False
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "lstAccounts_MouseUp", ex.Message, Erl())
         End Try

@@ -291,7 +291,7 @@ Partial Public Class frmRemote
                 Else
                     ' The extension comes from the selected contact's column 10. For example, "12"
                     ' makes the item read "Account: <number> ext 12".
-                    Dim extension As String = lstContacts.SelectedItems(0).SubItems(10).Text
+                    Dim extension As String = If(lstContacts.SelectedItems.Count > 0, lstContacts.SelectedItems(0).SubItems(10).Text, "")
                     If extension.Trim <> "" Then
                         extension = " ext " & extension
                     End If

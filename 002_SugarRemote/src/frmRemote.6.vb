@@ -4,10 +4,12 @@ Partial Public Class frmRemote
     Private Sub cmdConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdConnect.Click
         PictureBoxHourGlass.Visible = True
         If txtAddress.Text = "" Then
+            PictureBoxHourGlass.Visible = False
             MsgBox("Nothing to connect To")
         Else
             Call LoadLastConnected()
             If AgreeToConnect() = False Then
+                PictureBoxHourGlass.Visible = False
                 Exit Sub
             End If
             Try
@@ -66,8 +68,8 @@ Partial Public Class frmRemote
                         MyHtmlPage = "http://" & MyHtmlPage
                     End If
 
-                    If lstContacts.SelectedItems.Item(0).SubItems(2).Text.ToUpper.Contains("ILO") _
-                            Or lstContacts.SelectedItems.Item(0).SubItems(3).Text.ToUpper.Contains("ILO") Then
+                    If lstContacts.SelectedItems.Count > 0 AndAlso (lstContacts.SelectedItems.Item(0).SubItems(2).Text.ToUpper.Contains("ILO") _
+                            Or lstContacts.SelectedItems.Item(0).SubItems(3).Text.ToUpper.Contains("ILO")) Then
                         MyUri = AppPathFromRegistry("Firefox.exe", "")
                         If MsgBox("ILO Detected, Do you want to use Edge. You have to click IE-Mode once open", vbYesNo) = vbYes Then
                             Shell("""C:\Program Files (x86)\Microsoft\Edge\Application\msedge.exe""  " & txtAddress.Text & " --ie-mode-force --internet-explorer-integration=iemode --enable-features=msIEModeAlwaysWaitForUnload", AppWinStyle.NormalFocus)

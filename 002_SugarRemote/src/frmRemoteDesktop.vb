@@ -34,6 +34,7 @@ Public Class frmRemoteDesktop
 
         End If
 
+        LoadTheForm = True
         Exit Function
 
 Err_Handler:
@@ -44,13 +45,16 @@ Err_Handler:
 
     End Function
     ''' <summary>
-    ''' Retries with no limit until Connect returns without throwing, pausing with Wait(2) before
-    ''' every attempt, so an address that always fails keeps this call from returning.
+    ''' Retries until Connect returns without throwing, pausing with Wait(2) before every attempt,
+    ''' and gives up with False after MaxTry attempts.
     ''' </summary>
     Private Function TryToConnect(ByVal sAddress As String, ByVal sUser As String, ByVal sPassword As String, ByRef secured As MSTSCLib.IMsTscNonScriptable) As Boolean
         Dim bConnect As Boolean = False
+        Const MaxTry As Integer = 10
+        Dim iTry As Integer = 0
 
-        Do Until bConnect = True
+        Do Until bConnect = True Or iTry >= MaxTry
+            iTry += 1
             Try
                 Wait(2)
                 rdp.Server = sAddress

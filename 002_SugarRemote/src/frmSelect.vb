@@ -35,6 +35,7 @@ Public Class frmSelect
         Try
             moWhatToSelect = WhatToSelect
             msAccountID = AccountID
+            Call SetFormText()
             txtSearch.Text = ""
             mbOK = False
             ' The list is loaded before ShowDialog so the first row is already selected when the

@@ -35,8 +35,7 @@ Public Class frmSendLoginInfo
         ' keystrokes.
         Me.Visible = False
         Wait(2)
-        ' SendKeys reads + ^ % ~ ( ) and braces as key codes, not literal text.
-        My.Computer.Keyboard.SendKeys(TextBox1.Text)
+        My.Computer.Keyboard.SendKeys(SendKeysLiteral(TextBox1.Text))
 
         My.Computer.Keyboard.SendKeys("{ENTER}")
         Me.Close()

@@ -13,10 +13,11 @@ Public Class frmUDP
 
     Private Sub NewWait()
         ' Binds UDP port 55001 anew for each wait and releases it after one datagram.
-        Dim udpClient As UdpClient = New UdpClient(55001)
+        Dim udpClient As UdpClient = Nothing
         Dim remoteEndPoint As IPEndPoint = New IPEndPoint(IPAddress.Any, 0)
 
         Try
+            udpClient = New UdpClient(55001)
             ' Wait for incoming data
             Dim receivedData() As Byte = udpClient.Receive(remoteEndPoint)
 
@@ -43,16 +44,17 @@ Public Class frmUDP
         ' Stopped first so no second tick starts while DoEvents below dispatches messages.
         Timer1.Enabled = False
 
-        Dim t As New Threading.Thread(AddressOf NewWait)
+        ' A background thread, so a wait still blocked in Receive does not keep the program open.
+        Dim t As New Threading.Thread(AddressOf NewWait) With {.IsBackground = True}
         t.Start()
 
         ' Receive blocks until one datagram arrives; pumping messages keeps the window painting
-        ' meanwhile.
-        While t.IsAlive
+        ' meanwhile. Closing the window ends the wait.
+        While t.IsAlive And Not IsDisposed
             My.Application.DoEvents()
         End While
 
-        If msLastMessage <> "" Then
+        If msLastMessage <> "" And Not IsDisposed Then
 
             txtMessage.Text = msLastMessage
             Dim tempArray() As String
@@ -77,7 +79,7 @@ Public Class frmUDP
             End Select
         End If
 
-        Timer1.Enabled = True
+        Timer1.Enabled = Not IsDisposed
 
     End Sub
 End Class

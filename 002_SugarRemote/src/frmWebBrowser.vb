@@ -81,12 +81,11 @@ Public Class frmWebBrowser
             ' SendKeys types into whatever window is active, so the pause gives the browser time
             ' to take focus first.
             Wait(2)
-            ' Characters such as + ^ % ~ and braces are read as SendKeys codes, not typed as-is.
-            My.Computer.Keyboard.SendKeys(txtUser.Text)
+            My.Computer.Keyboard.SendKeys(SendKeysLiteral(txtUser.Text))
             ' Tab moves from the user field to the password field and Enter submits, so this
             ' button sends both credentials.
             My.Computer.Keyboard.SendKeys(vbTab)
-            My.Computer.Keyboard.SendKeys(txtPassword.Text)
+            My.Computer.Keyboard.SendKeys(SendKeysLiteral(txtPassword.Text))
             My.Computer.Keyboard.SendKeys(vbCr)
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -97,7 +96,7 @@ Public Class frmWebBrowser
         Try
             GroupBox1.Visible = False
             ' Focus is not moved here, so the password goes to whichever control already has it.
-            My.Computer.Keyboard.SendKeys(txtPassword.Text)
+            My.Computer.Keyboard.SendKeys(SendKeysLiteral(txtPassword.Text))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

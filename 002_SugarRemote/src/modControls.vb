@@ -57,10 +57,9 @@ Module modControls
         Try
             If oValue Is Nothing Then Exit Function
             For i As Integer = 0 To MyComboBox.Items.Count - 1
-                If MyComboBox.Items(i).value.ToUpper = oValue.ToString.ToUpper Then MyComboBox.SelectedIndex = i : Exit Function
-                If MyComboBox.Items(i).Text.ToUpper = oValue.ToString.ToUpper Then MyComboBox.SelectedIndex = i : Exit Function
+                If MyComboBox.Items(i).value.ToUpper = oValue.ToString.ToUpper Then MyComboBox.SelectedIndex = i : Return True
+                If MyComboBox.Items(i).Text.ToUpper = oValue.ToString.ToUpper Then MyComboBox.SelectedIndex = i : Return True
             Next
-            SelectItemInComboBoxByValue = True
         Catch ex As Exception
         End Try
     End Function
@@ -502,6 +501,7 @@ L0:
             Next
 
             Clipboard.SetText(str)
+            CopyListViewToClipBoard = True
         Catch ex As Exception
             WriteToLog(msModuleName, "CopyListViewToClipBoard", ex.Message, Erl())
         End Try
@@ -519,6 +519,7 @@ L0:
         Try
             str = MyListItem.SubItems(ColumnNumber).Text
             Clipboard.SetText(str)
+            CopyListViewItemToClipBoard = True
         Catch ex As Exception
             WriteToLog(msModuleName, "CopyListViewItemToClipBoard", ex.Message, Erl())
         End Try

@@ -149,7 +149,8 @@ Module modDatabases
             Else
                 'no records
             End If
-
+            MyRead.Close()
+            db.Close()
 
         Catch ex As Exception
             Debug.Print(ex.Message)
@@ -207,7 +208,7 @@ Module modDatabases
         Dim oReturn As Object = Now
         Try
             Dim bIsNull As Boolean = False
-            If oDate Is Nothing Then
+            If oDate Is Nothing OrElse IsDBNull(oDate) Then
                 bIsNull = True
             Else
                 oReturn = oDate

@@ -18,9 +18,9 @@ Module modMySQL
         ' LastName LIKE '%" & UserSpaceSeperatedWords & "%')
         Dim sReturn As String = ""
         Try
-            Dim sPreping As String = "AND"
+            Dim sPreping As String = "OR"
             If UseAND = True Then
-                sPreping = "OR"
+                sPreping = "AND"
             End If
 
             Dim iper As Integer = 0

@@ -384,9 +384,10 @@ Module modProgram
                 gsIniFilePath = My.Application.Info.DirectoryPath & "\Settings.ini"
             End If
 
-            giUdpPort = My.Computer.Registry.GetValue(
+            ' A missing key gives Nothing, so the default port is kept then.
+            giUdpPort = If(My.Computer.Registry.GetValue(
                 "HKEY_CURRENT_USER\Software\VB and VBA Program Settings\SugarRemote",
-            "giUdpPort", giUdpPort)
+            "giUdpPort", giUdpPort), giUdpPort)
 
             ThisVersion.a_Major = My.Application.Info.Version.Major
             ThisVersion.b_Minor = My.Application.Info.Version.Minor
@@ -657,7 +658,6 @@ Module modProgram
                 While (oReader.Read())
                     sReturn = oReader.Item("PollerID").ToString
                 End While
-                Return True
             Else
 
             End If
@@ -665,7 +665,7 @@ Module modProgram
             oDB = Nothing
         Catch ex As Exception
             Debug.Print(ex.Message)
-            Return False
+            Return ""
         End Try
         Return sReturn
 
@@ -844,8 +844,9 @@ Module modProgram
                 bReturn = True
             End If
             Dim sRelationshipID As String = ""
-            If InsertOrUpdateSugarRelation("gr_miscellaneous_accounts_c", "gr_miscellaneous_accountsgr_miscellaneous_idb", sID, "gr_miscellaneous_accountsaccounts_ida", AccountID, sRelationshipID, True) Then
-                bReturn = True
+            ' Only a new row needs its relation to the account; an updated row keeps its own.
+            If bInsertStatement And bReturn Then
+                bReturn = InsertOrUpdateSugarRelation("gr_miscellaneous_accounts_c", "gr_miscellaneous_accountsgr_miscellaneous_idb", sID, "gr_miscellaneous_accountsaccounts_ida", AccountID, sRelationshipID, True)
             End If
         Catch ex As Exception
             Debug.Print(ex.Message)

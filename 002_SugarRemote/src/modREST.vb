@@ -57,7 +57,7 @@ Module modREST
         'If they don't care, we're done
         Try
             If gbWebServiceOverWriteSecurity Then
-                Exit Try
+                Return True
             End If
 
             'First try Tls12 secure, then Tls secure and then Ssl3
@@ -108,7 +108,7 @@ Module modREST
             WriteToErrorLog(msModuleName, "EstablishProperProtocol", ex.Message, Erl())
         End Try
 
-        Return True
+        Return False
     End Function
 
     Public Enum RestModule_enum
@@ -214,7 +214,7 @@ Module modREST
     Public Function RESTCheck() As Boolean
         Dim bReview As Boolean
 
-        bReview = True
+        bReview = False
         Try
 
             Dim sURL As String = "http" & IIf(gbWebServiceSecure, "s", "") & "://" & gsWebService & "/sugarcrm/rest/check.php"
@@ -236,7 +236,7 @@ Module modREST
                     iCheck -= 1
                     If iCheck > 0 Then
                         EstablishProperProtocol()
-                        RESTCheck()
+                        bReview = RESTCheck()
                     End If
 
                 End If
@@ -372,7 +372,7 @@ Module modREST
         Return sText
     End Function
 
-    Public Function UploadMyFile(ByVal MyFile As String, ByVal sHttpURL As String, Optional ByVal sResponse As String = "") As Boolean
+    Public Function UploadMyFile(ByVal MyFile As String, ByVal sHttpURL As String, Optional ByRef sResponse As String = "") As Boolean
         Dim bReview As Boolean
         bReview = False
 
@@ -501,8 +501,6 @@ Module modREST
         Dim dt As New DataTable
 
         Try
-            sURL = "http://sugarcrm.zaldatia.example/rest/info.php?uid=1"
-
             Dim MyURL As String = sURL
 
             Using MyWC As New WebClient

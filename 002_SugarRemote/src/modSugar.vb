@@ -50,6 +50,8 @@ Module modSugar
                 MyLabel.Text = "Loging on SugarCRM"
                 My.Application.DoEvents()
                 Dim thread As System.Threading.Thread = New System.Threading.Thread(AddressOf TryToLoginSugarCRM)
+                ' Cleared first, so a login that throws leaves no session from an earlier one.
+                msID = ""
                 thread.Start()
                 While thread.IsAlive
                     My.Application.DoEvents()
@@ -61,6 +63,8 @@ Module modSugar
                     MyLabel.Text = "Bad URL"
                 ElseIf sID = "10" Then
                     MyLabel.Text = "Bad User or Password"
+                ElseIf sID = "" Then
+                    MyLabel.Text = "Failed to connect"
                 Else
                     MyLabel.Text = "Logon Successful"
                     gsUserID = goCW.doGetUserID(sID)

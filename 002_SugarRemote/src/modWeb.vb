@@ -66,8 +66,11 @@ Module modWeb
                 If oneElement.InnerText = TextOnLink Then
                     oneElement.InvokeMember("click")
                     ClickMyLink = True
+                    Exit For
                 Else
                     If FinMySubItem(oneElement, TextOnLink) Then
+                        ClickMyLink = True
+                        Exit For
                     End If
                 End If
             Next
@@ -86,8 +89,11 @@ Module modWeb
                 If oneElement.InnerText = TextOnLink Then
                     oneElement.InvokeMember("click")
                     FinMySubItem = True
+                    Exit For
                 Else
                     If FinMySubItem(oneElement, TextOnLink) Then
+                        FinMySubItem = True
+                        Exit For
                     End If
                 End If
             Next

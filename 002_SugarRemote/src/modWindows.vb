@@ -117,7 +117,7 @@ Module modWindows
             ' Throws when goActiveScreen is Nothing, which sends control to the Catch with the
             ' result still False.
             r = goActiveScreen.WorkingArea
-            Dim bSetPos As Boolean = SetWindowPos(myProcess.Handle, -1, r.Left + 1, r.Top + 1, r.Width, r.Height, SWP_NOSIZE + SWP_NOMOVE)
+            Dim bSetPos As Boolean = SetWindowPos(myProcess.MainWindowHandle, -1, r.Left + 1, r.Top + 1, r.Width, r.Height, SWP_NOSIZE + SWP_NOMOVE)
 
             If bWait Then
                 myProcess.WaitForExit()
@@ -367,4 +367,12 @@ Module modWindows
 
 
     End Sub
+
+    ''' <summary>
+    ''' Puts braces around each character SendKeys reads as a key code (+ ^ % ~ ( ) { } [ ]), so
+    ''' "p+ss" is typed as p+ss and not as p, Shift+s, s.
+    ''' </summary>
+    Public Function SendKeysLiteral(ByVal sText As String) As String
+        Return System.Text.RegularExpressions.Regex.Replace(sText, "[+^%~(){}\[\]]", "{$0}")
+    End Function
 End Module

@@ -49,8 +49,8 @@ Module modXML
                 NewRow("DialAs") = sDialAs
                 ds.Tables(0).Rows.Add(NewRow)
                 ds.WriteXml(gsPhoneNumberDialAsFile)
+                bResult = True
             End If
-            bResult = True
         Catch ex As Exception
             Debug.Print(ex.Message)
         Finally
@@ -74,8 +74,8 @@ Module modXML
                         Exit For
                     End If
                 Next
+                bResult = True
             End If
-            bResult = True
         Catch ex As Exception
             Debug.Print(ex.Message)
         Finally
@@ -98,9 +98,9 @@ Module modXML
             ds.ReadXml(gsPhoneNumberDialAsFile)
             If ds.Tables.Count = 0 Then
                 GenerateBlankXML(gsPhoneNumberDialAsFile)
-                ReadDialAsFile(ds)
+                ds.ReadXml(gsPhoneNumberDialAsFile)
             End If
-            bResult = True
+            bResult = ds.Tables.Count > 0
         Catch ex As Exception
             Debug.Print(ex.Message)
             bResult = False
@@ -123,7 +123,7 @@ Module modXML
             sContents &= "</Table>" & vbCrLf
             Dim info As Byte() = New UTF8Encoding(True).GetBytes(sContents)
             Dim fInfo As New System.IO.FileInfo(sFile)
-            Dim fStream As System.IO.FileStream = fInfo.OpenWrite()
+            Dim fStream As System.IO.FileStream = fInfo.Create()
             fStream.Write(info, 0, info.Length)
             fStream.Close()
             fInfo = Nothing

@@ -141,6 +141,20 @@ Public Class DialingTests
     End Sub
 
     <Fact>
+    Public Sub DialAsFileWithNoTable_IsWrittenAnewAndKeepsTheNumber()
+        File.WriteAllText(gsPhoneNumberDialAsFile, "<?xml version=""1.0"" standalone=""yes""?>" & vbCrLf & "<Table>" & Space(400) & "</Table>")
+        AddNumberToDialAsFile("5554000", "95554000")
+        Assert.Equal("95554000", LookUpNumber("5554000"))
+    End Sub
+
+    <Fact>
+    Public Sub AccountWithoutANumber_OffersNoCall()
+        Dim oForm As frmRemote = RemoteWithAccount("")
+        oForm.lstAccounts.GetType.GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oForm.lstAccounts, {New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0)})
+        Assert.False(oForm.RcCallAccount.Available)
+    End Sub
+
+    <Fact>
     Public Sub DialANumber_RefusesEmptyAndDialsTyped()
         Dim oForm As New frmDialANumber
         oForm.Show()

@@ -63,6 +63,20 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
+    Public Sub ResizingKeepsTheWindowTranslucentTillTheResizeEnds()
+        Dim f As frmMain = OpenMain()
+        Try
+            Fire(f, "OnResizeBegin")
+            f.Width += 20
+            Assert.Equal(gdTransparentLevel, f.Opacity)
+            Fire(f, "OnResizeEnd")
+            Assert.Equal(1.0, f.Opacity)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub NewerVersionShowsTheWarningAndItsClickRunsTheInstaller()
         Dim f As frmMain = OpenMain()
         RESTUpdateFromStatement("UPDATE `sugarcrm`.`gr_addon_versions` SET `major` = 99 WHERE `name` = 'SugarRemote'")

@@ -164,6 +164,10 @@ Public Class FrmRemoteTests
         Raise(moForm.lstAccounts, "OnColumnClick", New ColumnClickEventArgs(2))
         Raise(moForm.lstAccounts, "OnColumnClick", New ColumnClickEventArgs(2))
         Assert.Equal("Northwind Cafe", moForm.lstAccounts.Items(0).SubItems(2).Text)
+
+        ' Enter with no account selected loads nothing and raises nothing.
+        Pick(moForm.lstAccounts, "")
+        Raise(moForm.lstAccounts, "OnKeyDown", New KeyEventArgs(Keys.Enter))
     End Sub
 
     <Fact>
@@ -241,6 +245,14 @@ Public Class FrmRemoteTests
         Global.SugarRemote.My.MyProject.Forms.frmCredentials.Close()
         Threading.Thread.Sleep(1500)
         Assert.Contains(ToolsLog.Skip(iLog), Function(l) l.Contains(vbTab & "firefox.exe" & vbTab & "args=http://" & moForm.txtAddress.Text))
+
+        ' With no contact picked the browser still opens.
+        Pick(moForm.lstContacts, "")
+        iLog = ToolsLog.Length
+        moForm.cmdConnect.PerformClick()
+        Global.SugarRemote.My.MyProject.Forms.frmCredentials.Close()
+        Threading.Thread.Sleep(1500)
+        Assert.Contains(ToolsLog.Skip(iLog), Function(l) l.Contains(vbTab & "firefox.exe" & vbTab))
 
         UseTool("GrEsxi")
         Directory.CreateDirectory(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads"))

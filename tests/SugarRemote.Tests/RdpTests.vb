@@ -50,6 +50,7 @@ Public Class RdpTests
             MyForm.cmdReconnect.PerformClick()
             Assert.True(WaitFor(Function() MyForm.lblStatus.Text = "Connected"))
             Assert.True(MyListener.Pending())
+            Assert.False(MyForm.rdp.UseWaitCursor)
             ' The runner's own command line may count as an attempt, so the count is compared.
             Dim sAttempt As String = MyForm.lblAttempt.Text
             Assert.False(MyForm.GroupBox1.Visible)
@@ -106,10 +107,12 @@ Public Class RdpTests
         Dim MyListener As New TcpListener(IPAddress.Loopback, 3389)
         MyListener.Start()
         Dim MyForm As frmRDP = OpenRdp("127.0.0.1")
+        MyForm.txtDomain.Text = "CORP"
         Try
             MyForm.cmdReconnect.PerformClick()
             Assert.True(WaitFor(Function() MyForm.lblStatus.Text = "Connected"))
             Assert.True(MyListener.Pending())
+            Assert.Equal("CORP\admin", MyForm.rdp.UserName)
         Finally
             MyForm.Close()
             MyListener.Stop()

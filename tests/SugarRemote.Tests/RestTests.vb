@@ -34,4 +34,24 @@ Public Class RestTests
         Assert.Equal("", RESTUpdateFromStatement("UPDATE `sugarcrm`.`no_such_table` SET `a` = 1"))
     End Sub
 
+    <Fact>
+    Public Sub AServiceThatDoesNotAnswerFailsTheCheck()
+        Dim sService As String = gsWebService
+        gsWebService = "127.0.0.1:1"
+        Try
+            Assert.False(RESTCheck())
+        Finally
+            gsWebService = sService
+        End Try
+        Assert.True(RESTCheck())
+    End Sub
+
+    <Fact>
+    Public Sub ADownloadThatCannotBeSavedIsNotRun()
+        Dim oStatus As New Label
+        Dim sTarget As String = IO.Path.Combine(IO.Path.GetTempPath(), "nofolder_" & Guid.NewGuid.ToString("N"), "SugarRemote_Install.exe")
+        Dim oDownload As New Downloader_class("http://" & gsWebService & "/zips/SugarRemote/SugarRemote_Install.exe", sTarget, New ProgressBar, oStatus, True, True)
+        Assert.StartsWith("Download Failed", oStatus.Text)
+    End Sub
+
 End Class
