@@ -56,7 +56,7 @@ Partial Class frmRDP
         Me.lblAttempt = New System.Windows.Forms.Label()
         Me.txtHeight = New System.Windows.Forms.TextBox()
         Me.txtWidth = New System.Windows.Forms.TextBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.cmdSaveShortcut = New System.Windows.Forms.Button()
         Me.rdp = New AxMSTSCLib.AxMsRdpClient6NotSafeForScripting()
         Me.GroupBox2.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
@@ -305,7 +305,7 @@ Partial Class frmRDP
         Me.GroupBox1.Controls.Add(Me.txtHeight)
         Me.GroupBox1.Controls.Add(Me.txtWidth)
         Me.GroupBox1.Controls.Add(Me.chkSmartResize)
-        Me.GroupBox1.Controls.Add(Me.Button1)
+        Me.GroupBox1.Controls.Add(Me.cmdSaveShortcut)
         Me.GroupBox1.Controls.Add(Me.cmdReconnect)
         Me.GroupBox1.Controls.Add(Me.cmdCloseDialog)
         Me.GroupBox1.Controls.Add(Me.GroupBox2)
@@ -364,15 +364,15 @@ Partial Class frmRDP
         Me.txtWidth.Text = "1024"
         Me.txtWidth.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'Button1
+        'cmdSaveShortcut
         '
-        Me.Button1.Location = New System.Drawing.Point(354, 40)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(86, 24)
-        Me.Button1.TabIndex = 5
-        Me.Button1.Text = "Save Shortcut"
-        Me.ToolTipCopy.SetToolTip(Me.Button1, "Save a shortcut that opens this connection")
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.cmdSaveShortcut.Location = New System.Drawing.Point(354, 40)
+        Me.cmdSaveShortcut.Name = "cmdSaveShortcut"
+        Me.cmdSaveShortcut.Size = New System.Drawing.Size(86, 24)
+        Me.cmdSaveShortcut.TabIndex = 5
+        Me.cmdSaveShortcut.Text = "Save Shortcut"
+        Me.ToolTipCopy.SetToolTip(Me.cmdSaveShortcut, "Save a shortcut that opens this connection")
+        Me.cmdSaveShortcut.UseVisualStyleBackColor = True
         '
         'rdp
         '
@@ -438,6 +438,6 @@ Partial Class frmRDP
     Friend WithEvents lblAttempt As Label
     Friend WithEvents txtHeight As TextBox
     Friend WithEvents txtWidth As TextBox
-    Friend WithEvents Button1 As Button
+    Friend WithEvents cmdSaveShortcut As Button
     Friend WithEvents rdp As AxMSTSCLib.AxMsRdpClient6NotSafeForScripting
 End Class

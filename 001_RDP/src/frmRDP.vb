@@ -143,10 +143,6 @@ L0:
 
             Me.rdp.AdvancedSettings7.RDPPort = iPort
             Me.rdp.Connect()
-            If Me.rdp.Connected.ToString = "0" Then
-            Else
-
-            End If
 
 
             RetVal = True
@@ -166,9 +162,9 @@ L0:
         Me.ProgressBarLoading.Visible = False
         Me.GroupBox1.Visible = False
         ' Server holds the host only; the port is kept so that Re-Connect reaches the same port.
-        Me.txtAddress.Text = Me.rdp.Server.ToString & If(Me.rdp.AdvancedSettings7.RDPPort = 3389, "", ":" & Me.rdp.AdvancedSettings7.RDPPort)
-        Me.txtDomain.Text = Me.rdp.Domain.ToString
-        Me.txtUser.Text = Me.rdp.UserName.ToString
+        Me.txtAddress.Text = Me.rdp.Server & If(Me.rdp.AdvancedSettings7.RDPPort = 3389, "", ":" & Me.rdp.AdvancedSettings7.RDPPort)
+        Me.txtDomain.Text = Me.rdp.Domain
+        Me.txtUser.Text = Me.rdp.UserName
     End Sub
 
     Private Function SetStatus(sText As String, Optional cBackColor As Color = Nothing) As Boolean
@@ -274,7 +270,7 @@ L0:
         Try
             TryToConnect()
         Catch ex As Exception
-            WriteToLog(Me.Name, "ReadMyVersion", ex.Message, Erl())
+            WriteToLog(Me.Name, NameOf(cmdReconnect_Click), ex.Message, Erl())
         End Try
     End Sub
 
@@ -358,12 +354,12 @@ L0:
         Me.GroupBox1.Visible = True
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub cmdSaveShortcut_Click(sender As Object, e As EventArgs) Handles cmdSaveShortcut.Click
         Try
             Dim MyForm As New frmSaveShortcut
             MyForm.LoadTheForm(Me)
         Catch ex As Exception
-            WriteToLog(Me.Name, NameOf(Button1_Click), ex.Message, Erl())
+            WriteToLog(Me.Name, NameOf(cmdSaveShortcut_Click), ex.Message, Erl())
         End Try
     End Sub
 

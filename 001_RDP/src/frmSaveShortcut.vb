@@ -109,9 +109,7 @@ Public Class frmSaveShortcut
     End Sub
 
     Private Sub cmdFolderToSaveShortcut_Click(sender As Object, e As EventArgs) Handles cmdFolderToSaveShortcut.Click
-        If BrowseMyFile(txtFolderToSaveShortcut.Text, "") Then
-
-        End If
+        BrowseMyFile(txtFolderToSaveShortcut.Text, "")
     End Sub
 
     Private Sub cmdPathOfExe_Click(sender As Object, e As EventArgs) Handles cmdPathOfExe.Click

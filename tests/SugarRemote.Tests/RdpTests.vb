@@ -73,7 +73,7 @@ Public Class RdpTests
                          MyDialog.cmdCreateShortCut.PerformClick()
                      End Sub)
             MyForm.cmdShowMenu.PerformClick()
-            MyForm.Button1.PerformClick()
+            MyForm.cmdSaveShortcut.PerformClick()
 
             Dim sArgs() As String = sArguments.Split(" "c)
             Assert.Equal(4, sArgs.Length)
@@ -131,7 +131,7 @@ Public Class RdpTests
                          bStillOpen = MyDialog.Visible
                          MyDialog.cmdCancel.PerformClick()
                      End Sub)
-            MyForm.Button1.PerformClick()
+            MyForm.cmdSaveShortcut.PerformClick()
             Assert.True(bStillOpen)
             Assert.Empty(IO.Directory.GetFileSystemEntries(IO.Path.GetTempPath(), IO.Path.GetFileName(sFolder) & "*"))
         Finally
@@ -152,7 +152,7 @@ Public Class RdpTests
                          cFolderColor = MyDialog.txtFolderToSaveShortcut.BackColor
                          MyDialog.cmdCancel.PerformClick()
                      End Sub)
-            MyForm.Button1.PerformClick()
+            MyForm.cmdSaveShortcut.PerformClick()
             Assert.True(bStillOpen)
             Assert.Equal(Color.LightPink, cFolderColor)
         Finally
