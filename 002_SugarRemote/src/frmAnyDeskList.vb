@@ -185,7 +185,7 @@ Public Class frmAnyDeskList
 
             End If
         Catch ex As Exception
-            modErrorHandling.WriteToErrorLog(msModuleName, "ListView1_DoubleClick", ex.Message, Erl)
+            modErrorHandling.WriteToErrorLog(msModuleName, "ConnectToSelected", ex.Message, Erl)
         End Try
     End Sub
 

@@ -58,7 +58,7 @@ Partial Public Class frmEditSugarAccount
                     cmdSave.Enabled = False
             End Select
         Catch ex As Exception
-            modErrorHandling.WriteToErrorLog(msModuleName, "AAAAAAAAAAA", ex.Message, Erl())
+            modErrorHandling.WriteToErrorLog(msModuleName, "SetFormState", ex.Message, Erl())
         End Try
     End Sub
 
@@ -200,7 +200,7 @@ Partial Public Class frmEditSugarAccount
             txtDomain_W.BackColor = mbColor
             txtInternetMemo.BackColor = mbColor
         Catch ex As Exception
-            modErrorHandling.WriteToErrorLog(msModuleName, "ClearControls", ex.Message, Erl())
+            modErrorHandling.WriteToErrorLog(msModuleName, "SetControlsColor", ex.Message, Erl())
         End Try
     End Sub
 
@@ -531,7 +531,7 @@ Partial Public Class frmEditSugarAccount
 
             LoadContactList_Error = True
         Catch ex As Exception
-            modErrorHandling.WriteToErrorLog(msModuleName, "LoadTheRecord", ex.Message, Erl())
+            modErrorHandling.WriteToErrorLog(msModuleName, "LoadContactList", ex.Message, Erl())
         Finally
             sugarData.Dispose()
             sugarData = Nothing

@@ -102,7 +102,7 @@ Public Class frmKnowledgeList
 
 
         Catch ex As Exception
-            WriteToErrorLog(msModuleName, "LoadTheRecord", ex.Message, Erl())
+            WriteToErrorLog(msModuleName, "LoadTheList", ex.Message, Erl())
 
         Finally
             dt.Dispose()

@@ -36,7 +36,7 @@ Public Class frmProcessSelector
 
             SortMyListViewByColumn(ListView1, 1, False)
         Catch ex As Exception
-            WriteToLog(Me.Name, "LoadTheForm", ex.Message, Erl)
+            WriteToLog(Me.Name, "LoadList", ex.Message, Erl)
         End Try
     End Sub
 

@@ -312,7 +312,7 @@ Partial Public Class frmRemote
                 Clipboard.SetText(lstContacts.SelectedItems(0).SubItems(11).Text)
             End If
         Catch ex As Exception
-            WriteToErrorLog(msModuleName, "mnuCopyFullName_Click", ex.Message, Erl)
+            WriteToErrorLog(msModuleName, "mnuCopyUserPassword_Click", ex.Message, Erl)
         Finally
         End Try
     End Sub

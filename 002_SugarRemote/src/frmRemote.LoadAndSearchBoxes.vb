@@ -336,7 +336,7 @@ Partial Public Class frmRemote
             Next
 
         Catch ex As Exception
-            WriteToErrorLog(msModuleName, "LoadLayoutToolStripMenuItem_Click", ex.Message, Erl())
+            WriteToErrorLog(msModuleName, "LoadLayout", ex.Message, Erl())
         End Try
 
     End Sub
@@ -370,7 +370,7 @@ Partial Public Class frmRemote
                 Call HideTheSearchLists()
             End If
         Catch ex As Exception
-            WriteToErrorLog(msModuleName, "txtSeachAccount_KeyDown", ex.Message, Erl())
+            WriteToErrorLog(msModuleName, "SeachTextBoxOrList_KeyDown", ex.Message, Erl())
         End Try
 
     End Sub

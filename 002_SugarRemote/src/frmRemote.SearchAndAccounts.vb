@@ -152,7 +152,7 @@ Partial Public Class frmRemote
                 oListViewItem.SubItems.Add("0 Found")
             End If
         Catch ex As Exception
-            WriteToErrorLog(msModuleName, "LoadSearchList", ex.Message, Erl())
+            WriteToErrorLog(msModuleName, "LoadSearchAnythigList", ex.Message, Erl())
         Finally
             ' If RESTBigGet throws, this disposes the table created above instead of a result.
             MysqlTable.Dispose()
@@ -201,7 +201,7 @@ Partial Public Class frmRemote
             lstSearchReference.SendToBack()
 
         Catch ex As Exception
-            WriteToErrorLog(msModuleName, "ShowProperSearchList", ex.Message, Erl())
+            WriteToErrorLog(msModuleName, "HideTheSearchLists", ex.Message, Erl())
         End Try
     End Sub
     ''' <summary>

@@ -113,7 +113,7 @@ Partial Public Class frmRemote
             End If
 
         Catch ex As Exception
-            WriteToErrorLog(msModuleName, "LoadAccountListFromSelectedListview", ex.Message, Erl)
+            WriteToErrorLog(msModuleName, "LoadAccountAndContactListsFromSelectedListview", ex.Message, Erl)
         End Try
     End Function
 
@@ -237,7 +237,7 @@ Partial Public Class frmRemote
             End If
 
         Catch ex As Exception
-            WriteToErrorLog(msModuleName, "lstAccounts_DoubleClick", ex.Message, Erl)
+            WriteToErrorLog(msModuleName, "LoadSelectedRecord", ex.Message, Erl)
         End Try
     End Function
 

@@ -11,7 +11,7 @@ Public Class frmTools
             Me.Refresh()
 
         Catch ex As Exception
-            WriteToErrorLog(msModuleName, "AAAAAAAAAAA", ex.Message, Erl())
+            WriteToErrorLog(msModuleName, "SetStatus", ex.Message, Erl())
         End Try
     End Sub
 
@@ -141,7 +141,7 @@ Public Class frmTools
             End If
 
         Catch ex As Exception
-            WriteToErrorLog(msModuleName, "AAAAAAAAAAA", ex.Message, Erl())
+            WriteToErrorLog(msModuleName, "frmTools_FormClosing", ex.Message, Erl())
         End Try
     End Sub
 

@@ -168,7 +168,7 @@ Module modProgram
                     eReturn = ConnectionType_enum.WinBox
             End Select
         Catch ex As Exception
-            WriteToErrorLog(msModuleName, "ConnectionNameFromType", ex.Message, Erl)
+            WriteToErrorLog(msModuleName, "ConnectionTypeFromName", ex.Message, Erl)
         End Try
         Return eReturn
     End Function
@@ -1297,10 +1297,10 @@ Module modProgram
                     Shell(sMikrotikMePath & " " & gsUserID, AppWinStyle.NormalFocus)
                 End If
             Catch ex As Exception
-                WriteToErrorLog(msModuleName, "OpenMikrotikMeToolStripMenuItem_Click", ex.Message, Erl)
+                WriteToErrorLog(msModuleName, "OpenMikrotikMe", ex.Message, Erl)
             End Try
         Catch ex As Exception
-            WriteToErrorLog(msModuleName, "OpenMikrotikMeToolStripMenuItem_Click", ex.Message, Erl)
+            WriteToErrorLog(msModuleName, "OpenMikrotikMe", ex.Message, Erl)
         End Try
     End Sub
 

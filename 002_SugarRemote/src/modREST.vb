@@ -47,7 +47,7 @@ Module modREST
 
 
         Catch ex As Exception
-            WriteToErrorLog("modREST", "RESTCheck", ex.Message)
+            WriteToErrorLog("modREST", "RESTCheck2", ex.Message)
         End Try
 
         Return bReview
@@ -126,7 +126,7 @@ Module modREST
                     'Asset bad module
             End Select
         Catch ex As Exception
-            WriteToLog("modREST", "SqlStatementForMyModule", ex.Message)
+            WriteToLog("modREST", "ModuleFileName", ex.Message)
         End Try
 
         Return sRet
@@ -186,7 +186,7 @@ Module modREST
 
 
         Catch ex As Exception
-            WriteToErrorLog("modREST", "RESTGet", ex.Message)
+            WriteToErrorLog("modREST", "RESTBigGet", ex.Message)
         End Try
 
         Return dt
@@ -295,7 +295,7 @@ Module modREST
 
 
         Catch ex As Exception
-            WriteToErrorLog("modREST", "RESTPost", ex.Message & ", Last Key: " & sLastKey)
+            WriteToErrorLog("modREST", "RESTInsert", ex.Message & ", Last Key: " & sLastKey)
         End Try
         Return sText
     End Function
@@ -340,7 +340,7 @@ Module modREST
 
 
         Catch ex As Exception
-            WriteToErrorLog("modREST", "RESTPost", ex.Message & vbNewLine & "Row: " & iCounter)
+            WriteToErrorLog("modREST", "RESTUpdate", ex.Message & vbNewLine & "Row: " & iCounter)
         End Try
         Return sText
     End Function
@@ -367,7 +367,7 @@ Module modREST
 
 
         Catch ex As Exception
-            WriteToLog("modREST", "RESTPost", ex.Message)
+            WriteToLog("modREST", "RESTUpdateFromStatement", ex.Message)
         End Try
         Return sText
     End Function
@@ -491,7 +491,7 @@ Module modREST
 
             sJson = jsonString
         Catch ex As Exception
-            WriteToLog("modREST", "SendRequest", ex.Message)
+            WriteToLog("modREST", "RESTRequest", ex.Message)
         End Try
         Return sJson
 

@@ -238,7 +238,7 @@ Module modSugar
 
         Try
         Catch ex As Exception
-            WriteToErrorLog(msModuleName, "CorporationToSugar", ex.Message, Erl())
+            WriteToErrorLog(msModuleName, "SaveVersionNumberToServer", ex.Message, Erl())
         End Try
     End Function
 
