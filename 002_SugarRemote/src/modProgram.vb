@@ -403,23 +403,23 @@ Module modProgram
             gsPhoneIP = ReadIni("Settings", "gsPhoneIP", "")
             gsPhonePrefix = ReadIni("Settings", "gsPhonePrefix", "9")
             gsPhoneUserName = ReadIni("Settings", "gsPhoneUserName", "admin")
-            Dim gsEncryptedPhonePassword As String = ReadIni("Settings", "gsPhonePassword", "")
-            If gsEncryptedPhonePassword = "" Then
-                gsPhonePassword = gsEncryptedPhonePassword
+            Dim sEncryptedPhonePassword As String = ReadIni("Settings", "gsPhonePassword", "")
+            If sEncryptedPhonePassword = "" Then
+                gsPhonePassword = sEncryptedPhonePassword
             Else
                 Dim oCrypt As New Crypt_class(sEncryptionKey)
-                gsPhonePassword = oCrypt.DecryptData(gsEncryptedPhonePassword)
+                gsPhonePassword = oCrypt.DecryptData(sEncryptedPhonePassword)
             End If
             gbUseFortinetPhone = ReadIni("Settings", "gbUseFortinetPhone", True)
             gsDatabasePath = ""
             gsMySQLDatabasePath = ReadIni("Settings", "gsMySQLDatabasePath", gsMySQLDatabasePath)
             gsMySQLDatabaseUser = ReadIni("Settings", "gsMySQLDatabaseUser", "root")
-            Dim gsEncryptedMySQLDatabasePassword As String = ReadIni("Settings", "gsMySQLDatabasePassword", "")
-            If gsEncryptedMySQLDatabasePassword = "" Then
-                gsMySQLDatabasePassword = gsEncryptedMySQLDatabasePassword
+            Dim sEncryptedMySQLDatabasePassword As String = ReadIni("Settings", "gsMySQLDatabasePassword", "")
+            If sEncryptedMySQLDatabasePassword = "" Then
+                gsMySQLDatabasePassword = sEncryptedMySQLDatabasePassword
             Else
                 Dim oCrypt As New Crypt_class(sEncryptionKey)
-                gsMySQLDatabasePassword = oCrypt.DecryptData(gsEncryptedMySQLDatabasePassword)
+                gsMySQLDatabasePassword = oCrypt.DecryptData(sEncryptedMySQLDatabasePassword)
             End If
             gsPathOfGoogleChrome = ReadIni("Settings", "gsPathOfGoogleChrome", FindMyEXEPath("chrome.exe"))
             gsPathOfInternetExplorer = ReadIni("Settings", "gsPathOfInternetExplorer", FindMyEXEPath("IEXPLORE.EXE"))
@@ -578,16 +578,16 @@ Module modProgram
             WriteIni("Settings", "gsPhoneUserName", gsPhoneUserName)
 
             Dim oCrypt As New Crypt_class(sEncryptionKey)
-            Dim gsEncryptedPhonePassword As String = oCrypt.EncryptData(gsPhonePassword)
-            WriteIni("Settings", "gsPhonePassword", gsEncryptedPhonePassword)
+            Dim sEncryptedPhonePassword As String = oCrypt.EncryptData(gsPhonePassword)
+            WriteIni("Settings", "gsPhonePassword", sEncryptedPhonePassword)
 
 
             WriteIni("Settings", "Database", gsDatabasePath)
             WriteIni("Settings", "gsMySQLDatabasePath", gsMySQLDatabasePath)
             WriteIni("Settings", "gsMySQLDatabaseUser", gsMySQLDatabaseUser)
             Dim oCrypt3 As New Crypt_class(sEncryptionKey)
-            Dim gsEncryptedMySQLDatabasePassword As String = oCrypt3.EncryptData(gsMySQLDatabasePassword)
-            WriteIni("Settings", "gsMySQLDatabasePassword", gsEncryptedMySQLDatabasePassword)
+            Dim sEncryptedMySQLDatabasePassword As String = oCrypt3.EncryptData(gsMySQLDatabasePassword)
+            WriteIni("Settings", "gsMySQLDatabasePassword", sEncryptedMySQLDatabasePassword)
 
             WriteIni("Settings", "gbTransparentWhileMoving", gbTransparentWhileMoving)
             WriteIni("Settings", "gdTransparentLevel", gdTransparentLevel)
@@ -671,7 +671,7 @@ Module modProgram
 
 
     End Function
-    Public Function GetLogMeInAccountInfo(ID As Object, ByRef sUserName As String, ByRef sPassword As String, Optional ByRef MainID As Long = 0) As Boolean
+    Public Function GetLogMeInAccountInfo(ID As Object, ByRef sUserName As String, ByRef sPassword As String, Optional ByRef MiscID As Long = 0) As Boolean
         Dim bReturn As Boolean = False
 
         Try
@@ -695,7 +695,7 @@ Module modProgram
                 While (oReader.Read())
                     sUserName = oReader.Item("tblProfilesMiscInfo.Value1").ToString
                     sPassword = oReader.Item("tblProfilesMiscInfo.Value2").ToString
-                    MainID = oReader.Item("MiscID").ToString
+                    MiscID = oReader.Item("MiscID").ToString
                     bReturn = True
                 End While
 
@@ -708,7 +708,7 @@ Module modProgram
         Return bReturn
     End Function
 
-    Public Function GetLogMeInAccountInfoFromMySQL(ID As String, ByRef sUserName As String, ByRef sPassword As String, Optional ByRef MainID As Object = 0) As Boolean
+    Public Function GetLogMeInAccountInfoFromMySQL(ID As String, ByRef sUserName As String, ByRef sPassword As String, Optional ByRef MiscID As Object = 0) As Boolean
         Dim oDT As New DataTable
         Dim bReturn As Boolean = True
         Try
@@ -730,7 +730,7 @@ Module modProgram
                 For iLoop As Integer = 0 To oDT.Rows.Count - 1
                     sUserName = oDT.Rows(iLoop)("Value_1").ToString
                     sPassword = oDT.Rows(iLoop)("Value_2").ToString
-                    MainID = oDT.Rows(iLoop)("MiscID").ToString
+                    MiscID = oDT.Rows(iLoop)("MiscID").ToString
                 Next iLoop
 
                 bReturn = True
@@ -750,22 +750,22 @@ Module modProgram
         Dim bReturn As Boolean = False
         Try
 
-            Dim dObject As Object = 0
+            Dim oMiscID As Object = 0
             If gbUsingMySQL Then
                 Dim sID As String = ID
                 Dim sMySQLUserName As String = ""
                 Dim sMySQLPassword As String = ""
-                If GetLogMeInAccountInfoFromMySQL(sID, sMySQLUserName, sMySQLPassword, dObject) Then
-                    bReturn = UpdateLMIMySQL(sUserName, sPassword, dObject, ID)
+                If GetLogMeInAccountInfoFromMySQL(sID, sMySQLUserName, sMySQLPassword, oMiscID) Then
+                    bReturn = UpdateLMIMySQL(sUserName, sPassword, oMiscID, ID)
                 Else
                     Return bReturn
                 End If
             Else
                 Dim sOldUserName As String = ""
                 Dim sOldPassword As String = ""
-                If GetLogMeInAccountInfo(ID, sOldUserName, sOldPassword, dObject) Then
-                    If dObject <> 0 Then
-                        bReturn = UpdateLMI(ID, sUserName, sPassword, dObject)
+                If GetLogMeInAccountInfo(ID, sOldUserName, sOldPassword, oMiscID) Then
+                    If oMiscID <> 0 Then
+                        bReturn = UpdateLMI(ID, sUserName, sPassword, oMiscID)
                     End If
                 Else
                     bReturn = InsertLogMeInAccountInfo(ID, sUserName, sPassword)
@@ -1203,8 +1203,7 @@ Module modProgram
         Dim sReturn As String = ""
         Try
             Dim oCrypt As New Crypt_class(sEncryptionKey)
-            Dim sEncryptedValue As String = oCrypt.EncryptData(sStringToEncrypt)
-            sReturn = sEncryptedValue
+            sReturn = oCrypt.EncryptData(sStringToEncrypt)
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "EncryptString", ex.Message, Erl)
@@ -1219,8 +1218,7 @@ Module modProgram
                     sReturn = sStringToDecrypt
                 Case Else
                     Dim oCrypt As New Crypt_class(sEncryptionKey)
-                    Dim sOriginal As String = oCrypt.DecryptData(sStringToDecrypt)
-                    sReturn = sOriginal
+                    sReturn = oCrypt.DecryptData(sStringToDecrypt)
             End Select
 
         Catch ex As Exception

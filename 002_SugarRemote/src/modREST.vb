@@ -418,7 +418,6 @@ Module modREST
                             dt.Columns.Add(sColumnSplit(iCol))
                         Next
                     Else
-                        Dim dr As DataRow = dt.NewRow
                         dt.Rows.Add(sColumnSplit)
                     End If
 
@@ -477,12 +476,12 @@ Module modREST
             request.Method = MethodName(MyMethod)
             request.ContentLength = jsonDataBytes.Length
 
-            ' TECH: Send the request:
+            ' Send the request:
             Dim requestStream = request.GetRequestStream()
             requestStream.Write(jsonDataBytes, 0, jsonDataBytes.Length)
             requestStream.Close()
 
-            ' TECH: Grab the response into an object:
+            ' Grab the response into an object:
             Dim responseStream As Stream = request.GetResponse().GetResponseStream()
             Dim reader As New StreamReader(responseStream)
             Dim jsonString As String = reader.ReadToEnd()
@@ -501,8 +500,6 @@ Module modREST
         Dim dt As New DataTable
 
         Try
-            Dim MyURL As String = sURL
-
             Using MyWC As New WebClient
                 If gbWebServiceSecure Then
                     Net.ServicePointManager.SecurityProtocol = goSecurityProtocolType
@@ -511,7 +508,7 @@ Module modREST
                         Net.ServicePointManager.ServerCertificateValidationCallback = AddressOf ValidateRemoteCertificate
                     End If
                 End If
-                Dim sRet As String = MyWC.DownloadString(MyURL)
+                Dim sRet As String = MyWC.DownloadString(sURL)
 
                 dt = ConvertJSONToDataTable(sRet)
             End Using
@@ -538,7 +535,6 @@ Module modREST
                 Try
                     Dim iIndex As Integer = item.IndexOf(":")
                     Dim colName As String = item.Substring(0, iIndex - 1)
-                    Dim colValue As String = item.Substring(iIndex + 1)
 
                     If Not cols.Contains(colName) Then
                         cols.Add(colName.Replace("\""", ControlChars.Quote).Replace("""", ""))
@@ -550,7 +546,7 @@ Module modREST
                 End Try
             Next
 
-            ' : The first row will reveal the structure of the DataTable
+            ' The first row will reveal the structure of the DataTable
             Exit For
         Next
 
@@ -558,7 +554,7 @@ Module modREST
             dt.Columns.Add(col)
         Next
 
-        ' : Then populate the DataTable with the json string
+        ' Then populate the DataTable with the json string
         For Each row In jsonSplit
             Dim items = row.Replace("{", "").Replace("}", "").Split(
                 New Char() {","c},
