@@ -2,8 +2,6 @@ Option Explicit On
 
 Public Class frmAnyPhone
 
-    Dim SelectedID As Object = ""
-    Dim mbSearchCorporation As Boolean = False
     Dim mlitem As ListViewItem
     Dim FormOK As Boolean = False
     Dim mbStopLoadingTheList As Boolean = False
@@ -278,11 +276,6 @@ Public Class frmAnyPhone
     End Sub
 
     Private Sub lstAccounts_KeyDown(sender As Object, e As KeyEventArgs) Handles lstAccounts.KeyDown
-        If e.KeyCode = Keys.Escape Then
-
-        Else
-
-        End If
     End Sub
 
     Private Sub lstAccounts_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstAccounts.SelectedIndexChanged

@@ -28,7 +28,7 @@ Public Class frmKnowledgeList
         LoadTheForm = bReturnValue
     End Function
 
-    Private Function LoadTheList(Optional OnlyShowLast20 As Boolean = False) As Boolean
+    Private Function LoadTheList(Optional OnlyShowLast15 As Boolean = False) As Boolean
         Dim bReturnValue As Boolean = False
         Dim dt As New DataTable
         Try
@@ -58,7 +58,7 @@ Public Class frmKnowledgeList
                 sSQL += " ) "
             End If
 
-            If OnlyShowLast20 Then
+            If OnlyShowLast15 Then
                 sSQL += " ORDER BY `gr_knowledge`.`date_entered` DESC "
                 sSQL += " LIMIT 15 "
             Else
@@ -91,7 +91,7 @@ Public Class frmKnowledgeList
             End If
 
 
-            If OnlyShowLast20 Then
+            If OnlyShowLast15 Then
                 lblStatus.Text = "Showing the last 15 entries..."
             Else
                 lblStatus.Text = "Showing search result of [" & txtSearch.Text.Replace(" ", " AND ") & "]"

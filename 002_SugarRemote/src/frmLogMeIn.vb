@@ -5,7 +5,6 @@ Public Class frmLogMeIn
     Private msContactPassword As String = ""
     Private msModuleName As String = "frmLogMeIn"
     Private mbOkToClose As Boolean = False
-    Private miFames As Integer = 0
 
     Public Function LoadTheForm(ByVal sAcountName As String, ByVal sAccountPassword As String, ByVal sStationName As String, ByVal sUserPassword As String, Optional ByVal sUserName As String = "", Optional ByVal AccountUserName As String = "", Optional ByVal AccountPassword As String = "") As Boolean
         Try
@@ -154,7 +153,7 @@ Public Class frmLogMeIn
         End Try
     End Sub
 
-    Private Sub frmMain_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub frmLogMeIn_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         ' This keeps the button 20 pixels from the form's right edge.
         cmdForceClose.Left = Me.Width - cmdForceClose.Width - 20
         WebBrowser1.Width = Me.Width - 41
@@ -177,7 +176,7 @@ Public Class frmLogMeIn
         WebBrowser1.Tag = ""
     End Sub
 
-    Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmLogMeIn_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
 
@@ -222,13 +221,11 @@ Public Class frmLogMeIn
         On Error GoTo L0
         Dim I As Integer = 0
         Dim S As String = ""
-        Dim sFind As String = ""
-        Dim sSearch As String = ""
+        Dim sComputerName As String = ""
         Dim iStart As Integer
         Dim iStop As Integer
         Dim iLen As Integer
         Dim li As Integer = 0
-        Dim bFound As Boolean = False
 
         cboStation.Items.Clear()
 
@@ -237,7 +234,7 @@ Public Class frmLogMeIn
             Dim sComputerID As String = ""
 
             ' The computer id is the li element's id with its first four characters removed.
-            sComputerID = WebBrowser1.Document.Window.Frames.Item("IFrameInCenterPanel").Document.GetElementById("target").GetElementsByTagName("li")(li).Id.Substring(4).ToString
+            sComputerID = WebBrowser1.Document.Window.Frames.Item("IFrameInCenterPanel").Document.GetElementById("target").GetElementsByTagName("li")(li).Id.Substring(4)
             S = WebBrowser1.Document.Window.Frames.Item("IFrameInCenterPanel").Document.GetElementById("target").GetElementsByTagName("li")(li).InnerHtml
             ' The name is the text between the first ">" after "name inliner" and the next "<".
             ' For '<b class="name inliner">PC1</b>', iStart points at "P", iStop at "<" and iLen
@@ -246,10 +243,10 @@ Public Class frmLogMeIn
             iStart = InStr(iStart, S, ">") + 1
             iStop = InStr(iStart, S, "<")
             iLen = iStop - iStart
-            sSearch = Mid(S, iStart, iLen)
+            sComputerName = Mid(S, iStart, iLen)
 
 
-            cboStation.Items.Add(New ComboBoxItem(sComputerID, sSearch))
+            cboStation.Items.Add(New ComboBoxItem(sComputerID, sComputerName))
 
         Next
         ' The first item whose value equals the station box is selected. If none matches, nothing
@@ -294,7 +291,7 @@ L0:
         End If
     End Sub
 
-    Private Sub cmdConnected_Click(sender As Object, e As EventArgs) Handles cmdLogOut.Click
+    Private Sub cmdLogOut_Click(sender As Object, e As EventArgs) Handles cmdLogOut.Click
         Try
 
             ' Logout runs in the hidden second browser, so the page shown is not replaced. The
@@ -304,7 +301,7 @@ L0:
             mbOkToClose = True
 
         Catch ex As Exception
-            WriteToLog(Me.Name, "cmdConnected_Click", ex.Message, 0)
+            WriteToLog(Me.Name, "cmdLogOut_Click", ex.Message, 0)
 
         End Try
     End Sub

@@ -270,7 +270,6 @@ Public Class frmLogMeInAccount
         On Error GoTo ExitMe
 
         Dim iRow As Integer = 0
-        Dim sID As String = "", sName As String = ""
         Dim ThisHTML As String = ""
         Dim iStartingPosition As Integer, iLenToGet As Integer, iStartingEndTag As Integer
 
@@ -284,7 +283,7 @@ Public Class frmLogMeInAccount
             Dim sLink As String = ""
 
 
-            sLink = WebBrowser1.Document.Window.Frames("IFrameInCenterPanel").Document.GetElementById("target").GetElementsByTagName("li")(iRow2).Id.Substring(4).ToString
+            sLink = WebBrowser1.Document.Window.Frames("IFrameInCenterPanel").Document.GetElementById("target").GetElementsByTagName("li")(iRow2).Id.Substring(4)
             ThisHTML = WebBrowser1.Document.Window.Frames("IFrameInCenterPanel").Document.GetElementById("target").GetElementsByTagName("li")(iRow2).InnerHtml
             iStartingPosition = InStr(1, ThisHTML, "name inliner")
             iStartingPosition = InStr(iStartingPosition, ThisHTML, ">") + 1
@@ -318,7 +317,7 @@ ExitMe:
         End Try
     End Sub
 
-    Private Sub ListView1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstConnections.DoubleClick
+    Private Sub lstConnections_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstConnections.DoubleClick
     End Sub
 
     Private Sub SearchMyList(ByVal MyListView As ListView, ByVal MyText As String, ByRef iStartingRow As Integer)
@@ -411,7 +410,7 @@ ExitMe:
                 sSQL = sSQL & " `contacts_cstm`.`logmein_address_c` = '" & SqlText(lstConnections.SelectedItems(0).SubItems(0).Text) & "'   "
             End If
             sSQL = sSQL & "  WHERE (`contacts`.`id` = '" & SqlText(lstUsers.SelectedItems(0).SubItems(0).Text) & "')  "
-            Dim sRtn As String = RESTUpdateFromStatement(sSQL)
+            RESTUpdateFromStatement(sSQL)
 
             Call cboContact_SelectedIndexChanged(Nothing, Nothing)
 
@@ -422,10 +421,6 @@ ExitMe:
 
     End Sub
 
-
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs)
-
-    End Sub
 
     Private Sub EditToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
         Try
@@ -489,7 +484,7 @@ ExitMe:
                 sSQL = sSQL & " `accounts_cstm`.`logmein_address_c` = '" & SqlText(lstConnections.SelectedItems(0).SubItems(0).Text) & "'   "
             End If
             sSQL = sSQL & "  WHERE (`accounts_cstm`.`id_c` = '" & SqlText(cboContact.Items.Item(cboContact.SelectedIndex).value) & "')  "
-            Dim sRtn As String = RESTUpdateFromStatement(sSQL)
+            RESTUpdateFromStatement(sSQL)
 
             Call cboContact_SelectedIndexChanged(Nothing, Nothing)
         Catch ex As Exception
@@ -499,7 +494,7 @@ ExitMe:
 
     End Sub
 
-    Private Sub lblAccount_Click(sender As System.Object, e As System.EventArgs) Handles lblLoggedOnAccount.Click
+    Private Sub lblLoggedOnAccount_Click(sender As System.Object, e As System.EventArgs) Handles lblLoggedOnAccount.Click
         Call ConnectToAccount(lblAccount.Text, lblPassword.Text)
     End Sub
 

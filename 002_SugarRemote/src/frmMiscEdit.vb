@@ -121,7 +121,6 @@ Public Class frmMiscEdit
             Dim ssugarID As String = lblID.Text
             ' An empty ID label marks a new record, which gets a freshly generated ID.
             Dim bNewRecord As Boolean = ssugarID = ""
-            Dim sNewSugarID As String = ""
 
             If bNewRecord = True Then
                 ssugarID = GenerateSugarID()
@@ -147,7 +146,6 @@ Public Class frmMiscEdit
                 ' The insert counts as successful only if the returned ID is 31 to 39 characters
                 ' long; an empty or error reply counts as failure.
                 If ssugarID.Length > 30 And ssugarID.Length < 40 Then
-                    sNewSugarID = ssugarID
                     bSuccess = True
                 Else
                     bSuccess = False
@@ -155,7 +153,6 @@ Public Class frmMiscEdit
             Else
                 'Update
                 bSuccess = MakeZeroIfNull(RESTUpdate(sTableName, ssugarID, oValueCollection, "id"), "") = 1
-                sNewSugarID = ssugarID
             End If
 
 

@@ -21,10 +21,6 @@ Public Class frmRemoteDesktop
 
         TryToConnect(sAddress, sUser, sPassword, secured)
 
-        If rdp.Connected.ToString = "0" Then
-        Else
-        End If
-
         If gbRdpClipboardAccess Then
             Beep()
             Wait(1)

@@ -177,10 +177,6 @@ Public Class frmSelect
         Call LoadTheList()
     End Sub
 
-    Private Sub frmSelector_Load(sender As Object, e As EventArgs)
-
-    End Sub
-
     Private Sub cmdOk_Click(sender As Object, e As EventArgs)
         mbOK = True
         Close()

@@ -5,7 +5,7 @@ Imports System.Threading
 
 Public Class frmUDP
     Dim msLastMessage As String = ""
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmUDP_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Show()
 
         Timer1.Enabled = True
@@ -24,7 +24,7 @@ Public Class frmUDP
             ' Convert the byte array to a string
             Dim receivedMessage As String = Encoding.ASCII.GetString(receivedData)
 
-            msLastMessage = receivedMessage.ToString
+            msLastMessage = receivedMessage
             ' Close the UdpClient
             udpClient.Close()
             udpClient = Nothing

@@ -3,17 +3,17 @@ Public Class frmWarning
     ''' <summary>
     ''' Seconds left, counted down by the designer's one-second timer.
     ''' </summary>
-    Dim i As Integer = 30
+    Dim miSecondsLeft As Integer = 30
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
         'max time of set value is 30 seconds.
 
-        i = i - 1
+        miSecondsLeft = miSecondsLeft - 1
 
-        cmdOK.Text = "OK, " & i
+        cmdOK.Text = "OK, " & miSecondsLeft
 
         ' Closes on the 30th tick, once the button reads "OK, 0".
-        If i < 1 Then
+        If miSecondsLeft < 1 Then
 
             Close()
 
