@@ -8,10 +8,10 @@ Partial Public Class frmEditSugarAccount
 
     ''' <summary>
     ''' Returns True only when the name holds non-blank text; a blank or whitespace-only name, or
-    ''' any exception, returns False. Despite the variable's name, True means the check passed.
+    ''' any exception, returns False.
     ''' </summary>
     Private Function ValidateControls() As Boolean
-        Dim ValidateControls_Error As Boolean = False
+        Dim bReturn As Boolean = False
 
         Try
             Dim ValidateControls_TotalErrors As Int32 = 0
@@ -26,12 +26,12 @@ Partial Public Class frmEditSugarAccount
                 txtName.BackColor = SystemColors.Window
             End If
 
-            If ValidateControls_TotalErrors = 0 Then ValidateControls_Error = True
+            If ValidateControls_TotalErrors = 0 Then bReturn = True
         Catch ex As Exception
             modErrorHandling.WriteToErrorLog(msModuleName, "ValidateControls", ex.Message, Erl())
         End Try
 
-        Return ValidateControls_Error
+        Return bReturn
     End Function
 
     ''' <summary>
@@ -75,7 +75,7 @@ Partial Public Class frmEditSugarAccount
     ''' passed ByRef but never reassigned here.
     ''' </summary>
     Public Function LoadTheForm(ByRef ID As String, ByRef CallingForm As Form) As Boolean
-        Dim LoadTheForm_Error As Boolean = False
+        Dim bReturn As Boolean = False
 
         Try
             mbOK = False
@@ -104,7 +104,7 @@ Partial Public Class frmEditSugarAccount
                 End If
 
                 If mbOK = True Then
-                    LoadTheForm_Error = True
+                    bReturn = True
                 End If
             Else
                 MsgBox("Unable to open the record")
@@ -114,7 +114,7 @@ Partial Public Class frmEditSugarAccount
             modErrorHandling.WriteToErrorLog(msModuleName, "LoadTheForm", ex.Message, Erl())
         End Try
 
-        Return LoadTheForm_Error
+        Return bReturn
     End Function
 
     ''' <summary>
@@ -124,81 +124,81 @@ Partial Public Class frmEditSugarAccount
     ''' </summary>
     Private Sub SetControlsColor(ByVal MyMode As FormState_e)
         Try
-            Dim mbColor As System.Drawing.Color = SystemColors.Window
+            Dim cColor As System.Drawing.Color = SystemColors.Window
 
             Select Case MyMode
                 Case FormState_e.Edit
-                    mbColor = SystemColors.Window
+                    cColor = SystemColors.Window
                 Case FormState_e.Locked
-                    mbColor = Color.LightPink
+                    cColor = Color.LightPink
                 Case FormState_e.Read
-                    mbColor = Color.LemonChiffon
+                    cColor = Color.LemonChiffon
             End Select
 
             ' The customer radio buttons and the contact and misc lists are not recoloured here.
-            txtReference.BackColor = mbColor
-            cboAccountType.BackColor = mbColor
-            txtName.BackColor = mbColor
-            cboCompany.BackColor = mbColor
-            txtAddress.BackColor = mbColor
-            txtAddress2.BackColor = mbColor
-            txtCity.BackColor = mbColor
-            txtProvince.BackColor = mbColor
-            txtCountry.BackColor = mbColor
-            txtPostalCode.BackColor = mbColor
-            txtPhone.BackColor = mbColor
-            txtFax.BackColor = mbColor
-            txtPoller.BackColor = mbColor
-            txtData.BackColor = mbColor
-            txtDataName.BackColor = mbColor
-            txtCell.BackColor = mbColor
-            txtCellName.BackColor = mbColor
-            txtPager.BackColor = mbColor
-            txtPagerName.BackColor = mbColor
-            txtOther.BackColor = mbColor
-            txtOtherName.BackColor = mbColor
+            txtReference.BackColor = cColor
+            cboAccountType.BackColor = cColor
+            txtName.BackColor = cColor
+            cboCompany.BackColor = cColor
+            txtAddress.BackColor = cColor
+            txtAddress2.BackColor = cColor
+            txtCity.BackColor = cColor
+            txtProvince.BackColor = cColor
+            txtCountry.BackColor = cColor
+            txtPostalCode.BackColor = cColor
+            txtPhone.BackColor = cColor
+            txtFax.BackColor = cColor
+            txtPoller.BackColor = cColor
+            txtData.BackColor = cColor
+            txtDataName.BackColor = cColor
+            txtCell.BackColor = cColor
+            txtCellName.BackColor = cColor
+            txtPager.BackColor = cColor
+            txtPagerName.BackColor = cColor
+            txtOther.BackColor = cColor
+            txtOtherName.BackColor = cColor
 
-            txtNotes.BackColor = mbColor
+            txtNotes.BackColor = cColor
 
 
-            txtServerIp.BackColor = mbColor
-            txtServerUser.BackColor = mbColor
-            txtServerPass.BackColor = mbColor
+            txtServerIp.BackColor = cColor
+            txtServerUser.BackColor = cColor
+            txtServerPass.BackColor = cColor
 
-            txtAnyDeskID.BackColor = mbColor
-            txtAnyDeskPass.BackColor = mbColor
-            txtVncID.BackColor = mbColor
-            txtVncPassword.BackColor = mbColor
-            txtTvID.BackColor = mbColor
-            txtTvPass.BackColor = mbColor
-            txtRustDeskID.BackColor = mbColor
-            txtRustDeskPassword.BackColor = mbColor
-            txtLmiID.BackColor = mbColor
-            txtLmiUser.BackColor = mbColor
-            txtLmiPass.BackColor = mbColor
+            txtAnyDeskID.BackColor = cColor
+            txtAnyDeskPass.BackColor = cColor
+            txtVncID.BackColor = cColor
+            txtVncPassword.BackColor = cColor
+            txtTvID.BackColor = cColor
+            txtTvPass.BackColor = cColor
+            txtRustDeskID.BackColor = cColor
+            txtRustDeskPassword.BackColor = cColor
+            txtLmiID.BackColor = cColor
+            txtLmiUser.BackColor = cColor
+            txtLmiPass.BackColor = cColor
 
-            txtHs_P.BackColor = mbColor
-            txtHs_S.BackColor = mbColor
-            txtHs_W.BackColor = mbColor
-            txtDns_P.BackColor = mbColor
-            txtDns_S.BackColor = mbColor
-            txtDns_W.BackColor = mbColor
-            txtIp_P.BackColor = mbColor
-            txtIp_S.BackColor = mbColor
-            txtIp_W.BackColor = mbColor
+            txtHs_P.BackColor = cColor
+            txtHs_S.BackColor = cColor
+            txtHs_W.BackColor = cColor
+            txtDns_P.BackColor = cColor
+            txtDns_S.BackColor = cColor
+            txtDns_W.BackColor = cColor
+            txtIp_P.BackColor = cColor
+            txtIp_S.BackColor = cColor
+            txtIp_W.BackColor = cColor
 
-            txtInternetLogonName_P.BackColor = mbColor
-            txtInternetLogonName_S.BackColor = mbColor
-            txtInternetLogonName_W.BackColor = mbColor
+            txtInternetLogonName_P.BackColor = cColor
+            txtInternetLogonName_S.BackColor = cColor
+            txtInternetLogonName_W.BackColor = cColor
 
-            txtInternetLogonPass_P.BackColor = mbColor
-            txtInternetLogonPass_S.BackColor = mbColor
-            txtInternetLogonPass_W.BackColor = mbColor
+            txtInternetLogonPass_P.BackColor = cColor
+            txtInternetLogonPass_S.BackColor = cColor
+            txtInternetLogonPass_W.BackColor = cColor
 
-            txtDomain_P.BackColor = mbColor
-            txtDomain_S.BackColor = mbColor
-            txtDomain_W.BackColor = mbColor
-            txtInternetMemo.BackColor = mbColor
+            txtDomain_P.BackColor = cColor
+            txtDomain_S.BackColor = cColor
+            txtDomain_W.BackColor = cColor
+            txtInternetMemo.BackColor = cColor
         Catch ex As Exception
             modErrorHandling.WriteToErrorLog(msModuleName, "SetControlsColor", ex.Message, Erl())
         End Try
@@ -292,7 +292,7 @@ Partial Public Class frmEditSugarAccount
     ''' contact and misc lists. Returns True whenever no exception occurs, even when no row matches.
     ''' </summary>
     Private Function LoadTheRecord() As Boolean
-        Dim LoadTheRecord_Error As Boolean = False
+        Dim bReturn As Boolean = False
 
         Dim sugarData As DataTable = New DataTable
 
@@ -439,7 +439,7 @@ Partial Public Class frmEditSugarAccount
 
                 Next
 
-                LoadTheRecord_Error = True
+                bReturn = True
 
                 ' The fields are coloured before the lists load, so the colouring still applies if
                 ' a list load fails.
@@ -451,7 +451,7 @@ Partial Public Class frmEditSugarAccount
             End If
 
 
-            LoadTheRecord_Error = True
+            bReturn = True
         Catch ex As Exception
             modErrorHandling.WriteToErrorLog(msModuleName, "LoadTheRecord", ex.Message, Erl())
         Finally
@@ -463,7 +463,7 @@ Partial Public Class frmEditSugarAccount
             Me.Cursor = Cursors.Default
         End Try
 
-        Return LoadTheRecord_Error
+        Return bReturn
     End Function
 
 
@@ -472,7 +472,7 @@ Partial Public Class frmEditSugarAccount
     ''' name. Returns True whenever no exception occurs, including when there are no contacts.
     ''' </summary>
     Private Function LoadContactList() As Boolean
-        Dim LoadContactList_Error As Boolean = False
+        Dim bReturn As Boolean = False
 
         Dim sugarData As DataTable = New DataTable
 
@@ -525,11 +525,10 @@ Partial Public Class frmEditSugarAccount
                     lstContacts.Items.Add(newItem)
                 Next
 
-                LoadContactList_Error = True
             End If
 
 
-            LoadContactList_Error = True
+            bReturn = True
         Catch ex As Exception
             modErrorHandling.WriteToErrorLog(msModuleName, "LoadContactList", ex.Message, Erl())
         Finally
@@ -540,7 +539,7 @@ Partial Public Class frmEditSugarAccount
             lblContactListCount.Text = "List Count: " & lstContacts.Items.Count
         End Try
 
-        Return LoadContactList_Error
+        Return bReturn
     End Function
 
     ''' <summary>
@@ -548,7 +547,7 @@ Partial Public Class frmEditSugarAccount
     ''' descriptor or values hold the text of txtMiscSearch when it has any.
     ''' </summary>
     Private Function LoadMiscList() As Boolean
-        Dim LoadMiscList_Error As Boolean = False
+        Dim bReturn As Boolean = False
 
         Dim sugarData As DataTable = New DataTable
 
@@ -577,7 +576,7 @@ Partial Public Class frmEditSugarAccount
                 lstMisc.Items.Add(newItem)
             Next
 
-            LoadMiscList_Error = True
+            bReturn = True
         Catch ex As Exception
             modErrorHandling.WriteToErrorLog(msModuleName, "LoadMiscList", ex.Message, Erl())
         Finally
@@ -586,7 +585,7 @@ Partial Public Class frmEditSugarAccount
             lblMiscListCount.Text = "List Count: " & lstMisc.Items.Count
         End Try
 
-        Return LoadMiscList_Error
+        Return bReturn
     End Function
 
     Private Sub cmdMiscListSearch_Click(sender As Object, e As EventArgs) Handles cmdMiscListSearch.Click

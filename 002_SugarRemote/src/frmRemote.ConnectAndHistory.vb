@@ -13,17 +13,17 @@ Partial Public Class frmRemote
                 Exit Sub
             End If
             Try
-                Dim MyAnyDeskPath As String
+                Dim sRustDeskPath As String
                 Dim sRustDeskID As String
                 Dim sPassWordParam As String
                 Dim MyIDKey As String
                 Dim sCmd As String
 
                 If cboUsing.Text = "RustDesk" Then
-                    MyAnyDeskPath = modWindows.AppPathFromRegistry("RustDesk", ".RustDesk")
+                    sRustDeskPath = modWindows.AppPathFromRegistry("RustDesk", ".RustDesk")
                     sRustDeskID = txtAddress.Text.Replace(" ", "").Replace("-", "")
                     sPassWordParam = IIf(txtUserPassword.Text = "", " --password YOUR_DEFAULT_PASSWORD", " --password " & txtUserPassword.Text)
-                    Shell(modWindows.DoubleQuoteMyPath(MyAnyDeskPath) & " --connect " & sRustDeskID & sPassWordParam, AppWinStyle.NormalFocus)
+                    Shell(modWindows.DoubleQuoteMyPath(sRustDeskPath) & " --connect " & sRustDeskID & sPassWordParam, AppWinStyle.NormalFocus)
                 End If
 
                 If cboUsing.Text = "RemoteDesktop" Then
@@ -227,16 +227,15 @@ Partial Public Class frmRemote
             DT = modREST.RESTBigGet(s)
             If DT.Rows.Count > 0 Then
                 For D As Integer = 0 To DT.Rows.Count - 1
-                    Dim lstMyList As ListViewItem
+                    Dim MyListViewItem As ListViewItem
                     Dim bIsAccount As Boolean
 
-                    lstMyList = MyList.Items.Add(DT.Rows(D)!id.ToString)
+                    MyListViewItem = MyList.Items.Add(DT.Rows(D)!id.ToString)
                     bIsAccount = (DT.Rows(D)!parent_type.ToString = "Accounts")
-                    lstMyList.UseItemStyleForSubItems = True
+                    MyListViewItem.UseItemStyleForSubItems = True
                     Dim sFromAccount As String
                     Dim sContactID As String
                     Dim sParentType As String
-                    Dim ProtocolNumber As String
                     Dim ProtocolName As String
                     Dim sAccountRef As String
                     Dim sAccountName As String
@@ -245,7 +244,6 @@ Partial Public Class frmRemote
                     sFromAccount = ""
                     sContactID = DT.Rows(D)!ContactID.ToString
                     sParentType = DT.Rows(D)!parent_type.ToString
-                    ProtocolNumber = modProgram.ProtocolNumberFromSugar(DT.Rows(D)!selected_protocol.ToString)
                     ProtocolName = modProgram.NameOfProtocolFromSugar(DT.Rows(D)!selected_protocol.ToString)
                     sAccountRef = ""
                     sAccountName = ""
@@ -258,13 +256,13 @@ Partial Public Class frmRemote
                         sAccountRef = DT.Rows(D)!Ref2.ToString
                         sAccountName = DT.Rows(D)!ContactAccountName.ToString
                     End If
-                    lstMyList.SubItems.Add(sFromAccount)
-                    lstMyList.SubItems.Add(sContactID)
-                    lstMyList.SubItems.Add(sParentType)
-                    lstMyList.SubItems.Add(sAccountName)
-                    lstMyList.SubItems.Add(DT.Rows(D)!first_name.ToString & " " & DT.Rows(D)!last_name.ToString)
-                    lstMyList.SubItems.Add(ProtocolName)
-                    lstMyList.SubItems.Add(modDataInAndOut.DateTimeFromAnything(DT.Rows(D)!date_entered.ToString, True, False, True, False, "MM/dd HH:mm"))
+                    MyListViewItem.SubItems.Add(sFromAccount)
+                    MyListViewItem.SubItems.Add(sContactID)
+                    MyListViewItem.SubItems.Add(sParentType)
+                    MyListViewItem.SubItems.Add(sAccountName)
+                    MyListViewItem.SubItems.Add(DT.Rows(D)!first_name.ToString & " " & DT.Rows(D)!last_name.ToString)
+                    MyListViewItem.SubItems.Add(ProtocolName)
+                    MyListViewItem.SubItems.Add(modDataInAndOut.DateTimeFromAnything(DT.Rows(D)!date_entered.ToString, True, False, True, False, "MM/dd HH:mm"))
                 Next
             End If
             lblListCount_History.Text = lstHistory.Items.Count
@@ -278,15 +276,6 @@ Partial Public Class frmRemote
         End Try
         Return bReturn
     End Function
-    Private Sub AssignImagesToList()
-        Try
-            For Each li As ListViewItem In lstHistory.Items
-            Next
-        Catch ex As Exception
-            WriteToErrorLog(msModuleName, "AssignImagesToList", ex.Message, Erl())
-        End Try
-    End Sub
-
     Private Sub lblPassword_Click(sender As Object, e As EventArgs) Handles lblPassword.Click
         ShowOrHidePassword(txtUserPassword)
     End Sub
@@ -296,31 +285,31 @@ Partial Public Class frmRemote
 
             Select Case sLastConnectedUsing
                 Case "AnyDesk"
-                    SelectItemInComboBoxByValue(cboUsing, 8)
+                    SelectItemInComboBoxByValue(cboUsing, CInt(SelectedProtocol.AnyDesk))
                 Case "FileZilla"
                     SelectItemInComboBoxByValue(cboUsing, SelectedProtocol.FileZilla)
                 Case "GrEsxi"
-                    SelectItemInComboBoxByValue(cboUsing, 12)
+                    SelectItemInComboBoxByValue(cboUsing, CInt(SelectedProtocol.GrEsxi))
                 Case "GrMikro"
-                    SelectItemInComboBoxByValue(cboUsing, 9)
+                    SelectItemInComboBoxByValue(cboUsing, CInt(SelectedProtocol.GrMikro))
                 Case "None"
                     SelectItemInComboBoxByValue(cboUsing, SelectedProtocol.None)
                 Case "Putty"
-                    SelectItemInComboBoxByValue(cboUsing, 10)
+                    SelectItemInComboBoxByValue(cboUsing, CInt(SelectedProtocol.Putty))
                 Case "RDP"
-                    SelectItemInComboBoxByValue(cboUsing, 0)
+                    SelectItemInComboBoxByValue(cboUsing, CInt(SelectedProtocol.RemoteDesktop))
                 Case "RustDesk"
-                    SelectItemInComboBoxByValue(cboUsing, 11)
+                    SelectItemInComboBoxByValue(cboUsing, CInt(SelectedProtocol.RustDesk))
                 Case "TeamV"
-                    SelectItemInComboBoxByValue(cboUsing, 3)
+                    SelectItemInComboBoxByValue(cboUsing, CInt(SelectedProtocol.TeamViewer))
                 Case "Uvnc"
-                    SelectItemInComboBoxByValue(cboUsing, 5)
+                    SelectItemInComboBoxByValue(cboUsing, CInt(SelectedProtocol.UltraVNC))
                 Case "vSphere"
-                    SelectItemInComboBoxByValue(cboUsing, 7)
+                    SelectItemInComboBoxByValue(cboUsing, CInt(SelectedProtocol.vSphere))
                 Case "Web"
-                    SelectItemInComboBoxByValue(cboUsing, 6)
+                    SelectItemInComboBoxByValue(cboUsing, CInt(SelectedProtocol.WebBrowser))
                 Case "WinBox"
-                    SelectItemInComboBoxByValue(cboUsing, 1)
+                    SelectItemInComboBoxByValue(cboUsing, CInt(SelectedProtocol.Winbox))
             End Select
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "TranslateSelectedProticol", ex.Message, Erl())
@@ -339,20 +328,16 @@ Partial Public Class frmRemote
     Private Sub lstHistory_DoubleClick(sender As Object, e As EventArgs) Handles lstHistory.DoubleClick
         Dim bIsAccount As Boolean
         If lstHistory.SelectedItems.Count > 0 Then
-            bIsAccount = (lstHistory.SelectedItems(0).SubItems(3).Text = "Accounts")
+            bIsAccount = (lstHistory.SelectedItems(0).SubItems(ListCol_History.AccountOrContact).Text = "Accounts")
 
             Dim sAccountID As String
             Dim sContactID As String
-            Dim sContactName As String
-            Dim sAccountName As String
             Dim sProtocolName As String
 
 
-            sAccountID = lstHistory.SelectedItems(0).SubItems(1).Text
-            sContactID = lstHistory.SelectedItems(0).SubItems(2).Text
-            sContactName = lstHistory.SelectedItems(0).SubItems(4).Text
-            sAccountName = lstHistory.SelectedItems(0).SubItems(5).Text
-            sProtocolName = lstHistory.SelectedItems(0).SubItems(6).Text
+            sAccountID = lstHistory.SelectedItems(0).SubItems(ListCol_History.AccountID).Text
+            sContactID = lstHistory.SelectedItems(0).SubItems(ListCol_History.ContactID).Text
+            sProtocolName = lstHistory.SelectedItems(0).SubItems(ListCol_History.Using_e).Text
 
             If bIsAccount Then
                 If LoadList_Accounts(sAccountID, False) Then

@@ -9,16 +9,16 @@ Partial Public Class frmRemote
         ' get details
         ' send to modPhone
         Try
-            Dim PhoneNumberText As String
+            Dim sAccountName As String
             Dim PhoneNumber As String
 
             If lstAccounts.SelectedItems.Count > 0 Then
-                PhoneNumberText = lstAccounts.SelectedItems(0).SubItems(2).Text
+                sAccountName = lstAccounts.SelectedItems(0).SubItems(2).Text
                 PhoneNumber = lstAccounts.SelectedItems(0).SubItems(3).Text
                 ' A ToolStripItem's ToString returns its Text, so the last argument is True only
                 ' when the clicked item's text is exactly "Ask Again". Renaming that menu text
                 ' changes this flag.
-                If DialMyNumberFromAnyWhere(PhoneNumberText, PhoneNumber, False, lstAccounts.SelectedItems(0).Text, "NULL", (sender.ToString() = "Ask Again")) Then
+                If DialMyNumberFromAnyWhere(sAccountName, PhoneNumber, False, lstAccounts.SelectedItems(0).Text, "NULL", (sender.ToString() = "Ask Again")) Then
                     ' success
                 Else
                     ' failed

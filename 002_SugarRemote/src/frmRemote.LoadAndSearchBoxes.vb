@@ -158,15 +158,15 @@ Partial Public Class frmRemote
                 Next
             End If
 
-            Dim bLoginGood As Boolean = True
+            Dim bShowLoginForm As Boolean = True
             MouseWait(Me)
             If bByPassLogin Then
-                bLoginGood = False
+                bShowLoginForm = False
 
             Else
                 If bHaveUserNameFromComand = True And bHaveUserIDFromCommand = True Then
                     If LogonToSugar(lblStatus, gsUserID) Then
-                        bLoginGood = False
+                        bShowLoginForm = False
                     Else
                         Dim ret As MsgBoxResult = MsgBox("Failed to connect, Try Secondary server?", vbYesNo)
                         If ret = MsgBoxResult.Yes Then
@@ -176,12 +176,12 @@ Partial Public Class frmRemote
                             lblSecondarySiteSeperator.Visible = True
                             'now try to reconnect
                             If LogonToSugar(lblStatus, gsUserID) Then
-                                bLoginGood = False
+                                bShowLoginForm = False
                             Else
-                                bLoginGood = True
+                                bShowLoginForm = True
                             End If
                         Else
-                            bLoginGood = True
+                            bShowLoginForm = True
                         End If
                     End If
 
@@ -190,7 +190,7 @@ Partial Public Class frmRemote
             End If
 
             WriteToProgramLog("Got User name And ID")
-            If bLoginGood Then
+            If bShowLoginForm Then
                 'show login
                 If frmLogin.LoadTheForm(Me) Then
                     WriteToProgramLog("Running LoadTheForm")

@@ -67,14 +67,13 @@ Partial Public Class frmRemote
             If MyListView.SelectedItems.Count > 0 Then
                 Dim sAccountID As String = ""
                 Dim sContactID As String = ""
-                Dim sName As String = ""
                 ' The dispatch matches the control's Name string, so renaming one of these lists
                 ' silently stops it from loading anything.
                 Select Case MyListView.Name
                     Case "lstSearchAnything"
                         sAccountID = MyListView.SelectedItems(0).Text
-                        sName = MyListView.SelectedItems(0).SubItems(1).Text
-                        If LoadList_Contacts(sAccountID, sName, True) Then
+                        sContactID = MyListView.SelectedItems(0).SubItems(1).Text
+                        If LoadList_Contacts(sAccountID, sContactID, True) Then
                             lstContacts.Focus()
                         End If
                     Case "lstSearchAccount"
