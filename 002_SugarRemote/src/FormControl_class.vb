@@ -124,8 +124,6 @@ Public Class FormControl_class
                 For Each MyObject In ObjectToCopy.Items
                     ObjectToHoldAsOriginal.Items.Add(MyObject)
                 Next
-            Else
-
             End If
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "CopyControlToOriginal", ex.Message, Erl)

@@ -234,7 +234,6 @@ L0:
     Public Function LoadHistoryOrFavoritesList(ByRef MyList As ListView) As Boolean
         LoadHistoryOrFavoritesList = False
         Dim i As Integer
-        Dim iCount As Integer = 0
         Dim oRes As New DataTable
 
         Try
@@ -274,8 +273,7 @@ L0:
                 For i = 0 To oRes.Rows.Count - 1
                     ' Column 0 holds the zero-based row number, "0" for the newest row. The OLE DB
                     ' loader starts at "1".
-                    iCount = i
-                    Dim ndx As ListViewItem = MyList.Items.Add(CStr(iCount))
+                    Dim ndx As ListViewItem = MyList.Items.Add(CStr(i))
                     ' The parent_type match on "Accounts" is exact and case-sensitive. Any other
                     ' value is treated as a contact and takes the account linked to that contact.
                     Dim IsAccount As Boolean = (oRes.Rows(i)("parent_type").ToString = "Accounts")
@@ -480,7 +478,6 @@ L0:
         Try
             Dim iCounter As Integer
             Dim iCols As Integer = MyList.Columns.Count
-            Dim I As Integer = 0
             For iCounter = 0 To iCols - 1
                 str &= MyList.Columns(iCounter).Text & vbTab
             Next

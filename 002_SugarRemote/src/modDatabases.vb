@@ -90,8 +90,7 @@ Module modDatabases
             sSql = sSql & " Delete * From " & sTableName & "  "
             sSql = sSql & " WHERE ID = ?  "
 
-            Dim MyCmd As New OleDbCommand
-            MyCmd = New OleDbCommand(sSql, db)
+            Dim MyCmd As New OleDbCommand(sSql, db)
             MyCmd.Parameters.AddWithValue("@ID", CLng(ID))
             db.Open()
             MyCmd.ExecuteNonQuery()

@@ -1,7 +1,6 @@
 Imports System.Data.OleDb
 Module modMySQL
 
-    Private iTries As Integer
     Private msModuleName As String = "modMySQL"
 
     Public gsMySQLDatabasePath As String = "sugarcrm.example"
@@ -10,7 +9,7 @@ Module modMySQL
     Public gsMySQLDatabasePassword As String = "YOUR_DB_PASSWORD"
 
     ''' <summary>
-    ''' For "LastName" and the words "ab O'Neil" this builds: LastName LIKE '%ab%' &lt;sPreping&gt;
+    ''' For "LastName" and the words "ab O'Neil" this builds: LastName LIKE '%ab%' &lt;sConjunction&gt;
     ''' LastName LIKE '%O''Neil%'. Single quotes are doubled so they stay inside the literal.
     ''' </summary>
     Public Function WhereFieldEqualWords(sFieldName As String, sSpaceSeperatedWords As String, UseAND As Boolean) As String
@@ -18,20 +17,20 @@ Module modMySQL
         ' LastName LIKE '%" & UserSpaceSeperatedWords & "%')
         Dim sReturn As String = ""
         Try
-            Dim sPreping As String = "OR"
+            Dim sConjunction As String = "OR"
             If UseAND = True Then
-                sPreping = "AND"
+                sConjunction = "AND"
             End If
 
-            Dim iper As Integer = 0
+            Dim iWord As Integer = 0
             ' Split uses single spaces, so two adjacent spaces produce an empty word. Its LIKE
             ' '%%' matches every non-null value.
             For Each sWord In sSpaceSeperatedWords.Split(" ")
-                iper = iper + 1
-                If iper = 1 Then
+                iWord = iWord + 1
+                If iWord = 1 Then
                     sReturn = sReturn & sFieldName & " LIKE '%" & sWord.Replace("'", "''") & "%'"
                 Else
-                    sReturn = sReturn & " " & sPreping & " " & sFieldName & " LIKE '%" & sWord.Replace("'", "''") & "%'"
+                    sReturn = sReturn & " " & sConjunction & " " & sFieldName & " LIKE '%" & sWord.Replace("'", "''") & "%'"
                 End If
 
             Next
@@ -54,27 +53,27 @@ Module modMySQL
 
             myStatement = myStatement & "WHERE ("
 
-            Dim iper As Integer = 0
-            Dim ipword As Integer = 0
+            Dim iField As Integer = 0
+            Dim iWord As Integer = 0
 
             For Each sWord In SpaceSeperatedWords.Split(" ")
-                ipword = ipword + 1
+                iWord = iWord + 1
 
                 For Each sFieldName In CommaSeperatedFieldNames.Split(",")
-                    iper = iper + 1
+                    iField = iField + 1
                     ' Field names are trimmed so "name, city" works. Words are not trimmed.
                     sFieldName = sFieldName.Trim
 
-                    If iper = 1 Then
-                        myStatement = myStatement & "" & IIf(ipword = 1, "(", " AND (") & sFieldName & " LIKE '%" & sWord.Replace("'", "''") & "%'"
+                    If iField = 1 Then
+                        myStatement = myStatement & "" & IIf(iWord = 1, "(", " AND (") & sFieldName & " LIKE '%" & sWord.Replace("'", "''") & "%'"
                     Else
                         myStatement = myStatement & " OR " & sFieldName & " LIKE '%" & sWord.Replace("'", "''") & "%'"
                     End If
 
 
                 Next
-                ' Resetting iper makes the next word open its own group with " AND (".
-                iper = 0
+                ' Resetting iField makes the next word open its own group with " AND (".
+                iField = 0
 
                 myStatement = myStatement & ")"
 
@@ -209,8 +208,7 @@ Module modMySQL
             End If
             ' Save new record.
 
-            Dim cboSelectedProtocol As ComboBox = Nothing
-            WhatProtocolIsSelected(cboSelectedProtocol)
+            WhatProtocolIsSelected()
 
             ' Set stuff up to create a history record (for analytics).
             Dim sGuid As String = GenerateSugarID()

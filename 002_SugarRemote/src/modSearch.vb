@@ -19,7 +19,6 @@ Module modSearch
         Dim sqlString As String
         Dim oCommand As OleDb.OleDbCommand
         Dim oDataReader As OleDb.OleDbDataReader
-        Dim dataReader As OleDb.OleDbDataReader
         Dim oConnection As OleDb.OleDbConnection = New OleDb.OleDbConnection
         Dim sWhereStatement As String = ""
         Dim iColumn As Integer = 0
@@ -37,8 +36,7 @@ Module modSearch
             oCommand = New OleDb.OleDbCommand(sqlString, oConnection)
 
             oConnection.Open()
-            dataReader = oCommand.ExecuteReader()
-            oDataReader = dataReader
+            oDataReader = oCommand.ExecuteReader()
             Dim schemaTable As DataTable
             schemaTable = oDataReader.GetSchemaTable()
             Dim myRow As DataRow

@@ -36,7 +36,7 @@ Module modWindows
     ''' <param name="MyForm">Used to get the device's screen that it is on</param>
     Public Sub SetActiveScreen(ByVal MyForm As Form)
         Try
-            Dim DeviceName As String = Screen.FromControl(MyForm).DeviceName.ToString()
+            Dim DeviceName As String = Screen.FromControl(MyForm).DeviceName
             ' Matching by device name stores the instance from AllScreens; if nothing matches, the
             ' previous value is kept.
             For Each oScreen As Screen In Screen.AllScreens
@@ -95,7 +95,7 @@ Module modWindows
     End Function
 
     Public Function RunMyProccess(ByVal sPath As String, Optional ByVal sArguments As String = "", Optional ByVal bShowWindows As Boolean = True, Optional ByVal bWait As Boolean = False, Optional ByVal sWorkingDir As String = "", Optional ShellExecute As Boolean = False, Optional ByRef iProcessID As Long = 0) As Boolean
-        Dim bExitCode As Boolean = False
+        Dim bReturn As Boolean = False
         Try
             Dim startInfo As New ProcessStartInfo
             startInfo.FileName = sPath
@@ -117,20 +117,20 @@ Module modWindows
             ' Throws when goActiveScreen is Nothing, which sends control to the Catch with the
             ' result still False.
             r = goActiveScreen.WorkingArea
-            Dim bSetPos As Boolean = SetWindowPos(myProcess.MainWindowHandle, -1, r.Left + 1, r.Top + 1, r.Width, r.Height, SWP_NOSIZE + SWP_NOMOVE)
+            SetWindowPos(myProcess.MainWindowHandle, -1, r.Left + 1, r.Top + 1, r.Width, r.Height, SWP_NOSIZE + SWP_NOMOVE)
 
             If bWait Then
                 myProcess.WaitForExit()
             End If
             ' Set before ExitCode is read, because ExitCode throws while the process is still
             ' running; when bWait is False the Catch then leaves the result True.
-            bExitCode = True
+            bReturn = True
             Dim ExitCode As String = myProcess.ExitCode.ToString()
             Debug.Print(ExitCode)
         Catch ex As Exception
             Debug.Print(ex.Message)
         End Try
-        Return bExitCode
+        Return bReturn
     End Function
     ''' <summary>
     ''' Returns True when at least one instance exists. With several instances, the last one
@@ -208,7 +208,6 @@ Module modWindows
         Dim bResult As Boolean = False
         Try
             Dim WshShell = CreateObject("WScript.Shell")
-            WshShell = CreateObject("WScript.Shell")
             Dim desktopFolder As Object = WshShell.SpecialFolders("Desktop")
             Dim link As IWshShortcut = WshShell.CreateShortcut(desktopFolder & "\" & sNameOfSortcut & ".lnk")
 
