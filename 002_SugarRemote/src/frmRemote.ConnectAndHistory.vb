@@ -27,13 +27,13 @@ Partial Public Class frmRemote
                 End If
 
                 If cboUsing.Text = "RemoteDesktop" Then
-                    If ActivateMyRdpWindow(lstAccounts.SelectedItems.Item(0).SubItems(2).Text & " / " & txtUserName.Text, "RDP") = True Then
+                    If ActivateMyRdpWindow(lstAccounts.SelectedItems.Item(0).SubItems(ListCol_Account.Name).Text & " / " & txtUserName.Text, "RDP") = True Then
 
                     Else
 
-                        MyIDKey = lstAccounts.SelectedItems.Item(0).SubItems(2).Text.Replace(" ", "♥")
+                        MyIDKey = lstAccounts.SelectedItems.Item(0).SubItems(ListCol_Account.Name).Text.Replace(" ", "♥")
                         If moRemote_Structure.AccountOfContact = AccountOfContact_e.Contact Then
-                            MyIDKey &= "♥" & "-" & "♥" & lstContacts.SelectedItems.Item(0).SubItems(2).Text.Replace(" ", "♥") & "♥" & lstContacts.SelectedItems.Item(0).SubItems(3).Text.Replace(" ", "♥")
+                            MyIDKey &= "♥" & "-" & "♥" & lstContacts.SelectedItems.Item(0).SubItems(ListCol_Contact.FirstName).Text.Replace(" ", "♥") & "♥" & lstContacts.SelectedItems.Item(0).SubItems(ListCol_Contact.LastName).Text.Replace(" ", "♥")
                         End If
                         MyIDKey &= " " & txtAddress.Text.Replace(" ", "♥")
                         MyIDKey &= " " & txtUserName.Text.Replace(" ", "♥")
@@ -68,8 +68,8 @@ Partial Public Class frmRemote
                         MyHtmlPage = "http://" & MyHtmlPage
                     End If
 
-                    If lstContacts.SelectedItems.Count > 0 AndAlso (lstContacts.SelectedItems.Item(0).SubItems(2).Text.ToUpper.Contains("ILO") _
-                            Or lstContacts.SelectedItems.Item(0).SubItems(3).Text.ToUpper.Contains("ILO")) Then
+                    If lstContacts.SelectedItems.Count > 0 AndAlso (lstContacts.SelectedItems.Item(0).SubItems(ListCol_Contact.FirstName).Text.ToUpper.Contains("ILO") _
+                            Or lstContacts.SelectedItems.Item(0).SubItems(ListCol_Contact.LastName).Text.ToUpper.Contains("ILO")) Then
                         MyUri = AppPathFromRegistry("Firefox.exe", "")
                         If MsgBox("ILO Detected, Do you want to use Edge. You have to click IE-Mode once open", vbYesNo) = vbYes Then
                             Shell("""C:\Program Files (x86)\Microsoft\Edge\Application\msedge.exe""  " & txtAddress.Text & " --ie-mode-force --internet-explorer-integration=iemode --enable-features=msIEModeAlwaysWaitForUnload", AppWinStyle.NormalFocus)

@@ -13,8 +13,8 @@ Partial Public Class frmRemote
             Dim PhoneNumber As String
 
             If lstAccounts.SelectedItems.Count > 0 Then
-                sAccountName = lstAccounts.SelectedItems(0).SubItems(2).Text
-                PhoneNumber = lstAccounts.SelectedItems(0).SubItems(3).Text
+                sAccountName = lstAccounts.SelectedItems(0).SubItems(ListCol_Account.Name).Text
+                PhoneNumber = lstAccounts.SelectedItems(0).SubItems(ListCol_Account.Phone).Text
                 ' A ToolStripItem's ToString returns its Text, so the last argument is True only
                 ' when the clicked item's text is exactly "Ask Again". Renaming that menu text
                 ' changes this flag.
@@ -34,7 +34,7 @@ Partial Public Class frmRemote
     Private Sub SelectPhoneToDialToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SelectPhoneToDialToolStripMenuItem.Click
         If lstAccounts.SelectedItems.Count > 0 Then
             ' The account ID in column 0 is passed to the phone numbers window.
-            frmPhoneNumbers.LoadTheForm(lstAccounts.SelectedItems(0).SubItems(0).Text)
+            frmPhoneNumbers.LoadTheForm(lstAccounts.SelectedItems(0).SubItems(ListCol_Account.ID).Text)
         End If
     End Sub
 
@@ -51,8 +51,8 @@ Partial Public Class frmRemote
             Else
                 sID = lstContacts.SelectedItems(0).Text
             End If
-            Dim sAccountID As Object = lstAccounts.SelectedItems(0).SubItems(0).Text
-            Dim sWorkingOn As Object = lstAccounts.SelectedItems(0).SubItems(2).Text
+            Dim sAccountID As Object = lstAccounts.SelectedItems(0).SubItems(ListCol_Account.ID).Text
+            Dim sWorkingOn As Object = lstAccounts.SelectedItems(0).SubItems(ListCol_Account.Name).Text
             If frmEditContact.LoadTheForm(sID, sAccountID, sWorkingOn) Then
                 ' reload list
                 Wait(1)
@@ -85,7 +85,7 @@ Partial Public Class frmRemote
 
                 ' The address comes from column 4 of the selected contact, and the default mail
                 ' handler opens it.
-                System.Diagnostics.Process.Start(String.Format("mailto:{0}", lstContacts.SelectedItems(0).SubItems(4).Text))
+                System.Diagnostics.Process.Start(String.Format("mailto:{0}", lstContacts.SelectedItems(0).SubItems(ListCol_Contact.Email).Text))
             End If
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "mnuEmailThisContact_Click", ex.Message, Erl)
@@ -98,7 +98,7 @@ Partial Public Class frmRemote
             If lstContacts.SelectedItems.Count > 0 Then
                 ' Trim removes the joining space when one part is empty. For example, "Ann" and ""
                 ' give "Ann" rather than "Ann ".
-                Clipboard.SetText((lstContacts.SelectedItems(0).SubItems(2).Text & " " & lstContacts.SelectedItems(0).SubItems(3).Text).Trim())
+                Clipboard.SetText((lstContacts.SelectedItems(0).SubItems(ListCol_Contact.FirstName).Text & " " & lstContacts.SelectedItems(0).SubItems(ListCol_Contact.LastName).Text).Trim())
             End If
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "mnuCopyFullName_Click", ex.Message, Erl)
@@ -110,7 +110,7 @@ Partial Public Class frmRemote
 
         Try
             If lstContacts.SelectedItems.Count > 0 Then
-                Clipboard.SetText(lstContacts.SelectedItems(0).SubItems(8).Text.Trim())
+                Clipboard.SetText(lstContacts.SelectedItems(0).SubItems(ListCol_Contact.Anydesk).Text.Trim())
             End If
         Catch ex As Exception
         Finally
@@ -120,7 +120,7 @@ Partial Public Class frmRemote
     Private Sub mnuCopyIpAddress_Click(sender As Object, e As EventArgs) Handles mnuCopyIpAddress.Click
         Try
             If lstContacts.SelectedItems.Count > 0 Then
-                Clipboard.SetText(lstContacts.SelectedItems(0).SubItems(6).Text.Trim())
+                Clipboard.SetText(lstContacts.SelectedItems(0).SubItems(ListCol_Contact.IP).Text.Trim())
             End If
         Catch ex As Exception
 
@@ -132,7 +132,7 @@ Partial Public Class frmRemote
     Private Sub mnuCopyEmailAddress_Click(sender As Object, e As EventArgs) Handles mnuCopyEmailAddress.Click
         Try
             If lstContacts.SelectedItems.Count > 0 Then
-                Clipboard.SetText(lstContacts.SelectedItems(0).SubItems(4).Text.Trim())
+                Clipboard.SetText(lstContacts.SelectedItems(0).SubItems(ListCol_Contact.Email).Text.Trim())
             End If
         Catch ex As Exception
         Finally
@@ -143,7 +143,7 @@ Partial Public Class frmRemote
     Private Sub mnuCopyUserName_Click(sender As Object, e As EventArgs) Handles mnuCopyUserName.Click
         Try
             If lstContacts.SelectedItems.Count > 0 Then
-                Clipboard.SetText(lstContacts.SelectedItems(0).SubItems(7).Text.Trim())
+                Clipboard.SetText(lstContacts.SelectedItems(0).SubItems(ListCol_Contact.UserName).Text.Trim())
             End If
         Catch ex As Exception
         Finally
@@ -156,8 +156,8 @@ Partial Public Class frmRemote
             Dim sPhoneNumber As String
 
             If lstContacts.SelectedItems.Count > 0 Then
-                sLoadName = lstContacts.SelectedItems(0).SubItems(2).Text
-                sPhoneNumber = lstContacts.SelectedItems(0).SubItems(5).Text
+                sLoadName = lstContacts.SelectedItems(0).SubItems(ListCol_Contact.FirstName).Text
+                sPhoneNumber = lstContacts.SelectedItems(0).SubItems(ListCol_Contact.Phone).Text
                 ' An account row must also be selected. Without one the index throws, and the
                 ' error is logged.
                 If DialMyNumberFromAnyWhere(sLoadName, sPhoneNumber, True, lstAccounts.SelectedItems(0).Text, lstContacts.SelectedItems(0).Text, (sender.ToString() = "Ask Again")) Then
@@ -184,11 +184,11 @@ Partial Public Class frmRemote
             Dim bHasExtension As Boolean
             Dim sDialString As String
             If lstContacts.SelectedItems.Count > 0 Then
-                sLoadName = lstContacts.SelectedItems(0).SubItems(2).Text & ", " & lstContacts.SelectedItems(0).SubItems(3).Text
+                sLoadName = lstContacts.SelectedItems(0).SubItems(ListCol_Contact.FirstName).Text & ", " & lstContacts.SelectedItems(0).SubItems(ListCol_Contact.LastName).Text
                 ' The number comes from the selected account row, not the contact row. The contact
                 ' supplies only the name and the extension.
-                sPhoneNumber = lstAccounts.SelectedItems(0).SubItems(3).Text
-                sExtension = lstContacts.SelectedItems(0).SubItems(10).Text
+                sPhoneNumber = lstAccounts.SelectedItems(0).SubItems(ListCol_Account.Phone).Text
+                sExtension = lstContacts.SelectedItems(0).SubItems(ListCol_Contact.Extension).Text
                 ' This flag is passed as the third argument, and it is True only when an extension
                 ' was appended above.
                 bHasExtension = (Not sExtension.Trim() = "")  ' so we don't add twice
@@ -223,7 +223,7 @@ Partial Public Class frmRemote
     Private Sub mnuCopyPhoneNumber_Click(sender As Object, e As EventArgs) Handles mnuCopyPhoneNumber.Click
         Try
             If lstContacts.SelectedItems.Count > 0 Then
-                Clipboard.SetText(lstContacts.SelectedItems(0).SubItems(5).Text.Trim())
+                Clipboard.SetText(lstContacts.SelectedItems(0).SubItems(ListCol_Contact.Phone).Text.Trim())
             End If
         Catch ex As Exception
         Finally
@@ -309,7 +309,7 @@ Partial Public Class frmRemote
             If lstContacts.SelectedItems.Count > 0 Then
                 ' Unlike the other copy items, this is not trimmed, so leading or trailing spaces
                 ' in the stored value are kept.
-                Clipboard.SetText(lstContacts.SelectedItems(0).SubItems(11).Text)
+                Clipboard.SetText(lstContacts.SelectedItems(0).SubItems(ListCol_Contact.UserPassword).Text)
             End If
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "mnuCopyUserPassword_Click", ex.Message, Erl)
@@ -462,7 +462,7 @@ Partial Public Class frmRemote
             lstContacts.Items.Clear()
             ' The reload uses the account ID in column 0 of the selected account. With no account
             ' selected, the index throws and the error is swallowed.
-            LoadList_Contacts(lstAccounts.SelectedItems(0).SubItems(0).Text, "", False)
+            LoadList_Contacts(lstAccounts.SelectedItems(0).SubItems(ListCol_Account.ID).Text, "", False)
         Catch ex As Exception
 
         Finally

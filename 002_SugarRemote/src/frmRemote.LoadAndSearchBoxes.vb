@@ -242,7 +242,7 @@ Partial Public Class frmRemote
     Private Sub lstAccounts_DoubleClick(sender As Object, e As EventArgs) Handles lstAccounts.DoubleClick
 
         Call LoadAccountAndContactListsFromSelectedListview(lstAccounts)
-        Call LoadList_Contacts(lstAccounts.SelectedItems(0).SubItems(0).Text, "", False)
+        Call LoadList_Contacts(lstAccounts.SelectedItems(0).SubItems(ListCol_Account.ID).Text, "", False)
         ListViewBoldMyRow(sender)
 
         Call LoadSelectedRecord(lstAccounts)
@@ -253,7 +253,7 @@ Partial Public Class frmRemote
 
         If e.KeyCode = Keys.Enter AndAlso lstAccounts.SelectedItems.Count > 0 Then
             Call LoadAccountAndContactListsFromSelectedListview(lstAccounts)
-            Call LoadList_Contacts(lstAccounts.SelectedItems(0).SubItems(0).Text, "", False)
+            Call LoadList_Contacts(lstAccounts.SelectedItems(0).SubItems(ListCol_Account.ID).Text, "", False)
             ListViewBoldMyRow(sender)
         End If
 
@@ -270,12 +270,12 @@ Partial Public Class frmRemote
         Try
             If sender.SelectedItems.Count > 0 Then
                 If lstAccounts.SelectedItems.Count > 0 Then
-                    If lstAccounts.SelectedItems(0).SubItems(3).Text.Trim = "" Or lstAccounts.SelectedItems(0).SubItems(3).Text.Trim = "000-000-0000" Then
+                    If lstAccounts.SelectedItems(0).SubItems(ListCol_Account.Phone).Text.Trim = "" Or lstAccounts.SelectedItems(0).SubItems(ListCol_Account.Phone).Text.Trim = "000-000-0000" Then
                         RcCallAccount.Visible = False
                     Else
                         RcCallAccount.Visible = True
-                        RcCallAccount.Text = "Call: " & lstAccounts.SelectedItems(0).SubItems(3).Text
-                        AskAgainToolStripMenuItem2.Visible = lstAccounts.SelectedItems(0).SubItems(3).Text.Substring(0, 3) = "450"
+                        RcCallAccount.Text = "Call: " & lstAccounts.SelectedItems(0).SubItems(ListCol_Account.Phone).Text
+                        AskAgainToolStripMenuItem2.Visible = lstAccounts.SelectedItems(0).SubItems(ListCol_Account.Phone).Text.Substring(0, 3) = "450"
                     End If
                 End If
             End If

@@ -285,30 +285,30 @@ Partial Public Class frmRemote
     Private Sub lstContacts_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstContacts.MouseUp
         Try
             If lstAccounts.SelectedItems.Count > 0 Then
-                If lstAccounts.SelectedItems(0).SubItems(3).Text.Trim = "" Then
+                If lstAccounts.SelectedItems(0).SubItems(ListCol_Account.Phone).Text.Trim = "" Then
                     DialUsingAccount.Visible = False
                 Else
                     ' The extension comes from the selected contact's column 10. For example, "12"
                     ' makes the item read "Account: <number> ext 12".
-                    Dim extension As String = If(lstContacts.SelectedItems.Count > 0, lstContacts.SelectedItems(0).SubItems(10).Text, "")
+                    Dim extension As String = If(lstContacts.SelectedItems.Count > 0, lstContacts.SelectedItems(0).SubItems(ListCol_Contact.Extension).Text, "")
                     If extension.Trim <> "" Then
                         extension = " ext " & extension
                     End If
                     DialUsingAccount.Visible = True
-                    DialUsingAccount.Text = "Account: " & lstAccounts.SelectedItems(0).SubItems(3).Text & extension
+                    DialUsingAccount.Text = "Account: " & lstAccounts.SelectedItems(0).SubItems(ListCol_Account.Phone).Text & extension
                     ' The ask-again item shows only when the account number starts with "450".
-                    AskAgainToolStripMenuItem1.Visible = (lstAccounts.SelectedItems(0).SubItems(3).Text.Substring(0, 3) = "450")
+                    AskAgainToolStripMenuItem1.Visible = (lstAccounts.SelectedItems(0).SubItems(ListCol_Account.Phone).Text.Substring(0, 3) = "450")
                 End If
             End If
             If lstContacts.SelectedItems.Count > 0 Then
-                If lstContacts.SelectedItems(0).SubItems(5).Text.Trim = "" Then
+                If lstContacts.SelectedItems(0).SubItems(ListCol_Contact.Phone).Text.Trim = "" Then
                     DialUsingCell.Visible = False
                 Else
                     DialUsingCell.Visible = True
-                    DialUsingCell.Text = "Cell Phone: " & lstContacts.SelectedItems(0).SubItems(5).Text
+                    DialUsingCell.Text = "Cell Phone: " & lstContacts.SelectedItems(0).SubItems(ListCol_Contact.Phone).Text
                     ' Same rule as the account number: the ask-again item shows only for cell
                     ' numbers starting with "450".
-                    AskAgainToolStripMenuItem.Visible = (lstContacts.SelectedItems(0).SubItems(5).Text.Substring(0, 3) = "450")
+                    AskAgainToolStripMenuItem.Visible = (lstContacts.SelectedItems(0).SubItems(ListCol_Contact.Phone).Text.Substring(0, 3) = "450")
                 End If
             End If
 
