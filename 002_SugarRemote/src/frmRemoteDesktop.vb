@@ -108,9 +108,9 @@ Err_Handler:
         Timer1.Enabled = False
         ProgressBarLoading.Visible = False
 
-        txtAddress.Text = rdp.Server.ToString
-        txtDomain.Text = rdp.Domain.ToString
-        txtUser.Text = rdp.UserName.ToString
+        txtAddress.Text = rdp.Server
+        txtDomain.Text = rdp.Domain
+        txtUser.Text = rdp.UserName
 
 
     End Sub

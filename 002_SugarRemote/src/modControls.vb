@@ -165,7 +165,7 @@ Module modControls
         ' sends a Tab keystroke to move focus to the next control.
         If lStart < 1 Or KeyCode.KeyCode = Keys.Left Or KeyCode.KeyCode = Keys.Right Then
             If KeyCode.KeyCode = Keys.Return And SendTabOnCR = True Then
-                SendKeys.Send(Chr(9))
+                SendKeys.Send(vbTab)
                 Wait(0)
                 Exit Sub
             Else
@@ -186,7 +186,7 @@ Module modControls
                     If KeyCode.KeyCode = Keys.Return Then
                         MyCombobox.SelectedIndex = Index
                         If SendTabOnCR = True Then
-                            SendKeys.Send(Chr(9))
+                            SendKeys.Send(vbTab)
                             Wait(0)
                         End If
                     End If
